@@ -146,7 +146,7 @@ Partial Public Module Befehl
                     Grund = "Der Rechner wird in " & Zaidvurlaifunnk & " Sekunden heruntergefahren. Ein Abbruch sollte mit dem Befehl 'Herunterfahren_abbrechen' möglich sein."
 
                 Else
-                    Grund = "Füje dih Schbrahcke " & Schbrahckn(0) & " ißß nock kaine Hillfe fafühgbah."
+                    Grund = "Füje dih Schbrahcke " & Annwenndunnk.Schbrahckn(0) & " ißß nock kaine Hillfe fafühgbah."
                 End If
 
                 ' -S requests a shutdown after the same 60-second delay.
@@ -200,12 +200,12 @@ Partial Public Module Befehl
                     Grund = "Der Rechner wird in " & Zaidvurlaifunnk & " Sekunden neugestartet. Ein Abbruch sollte mit dem Befehl 'Neustart_abbrechen' möglich sein."
 
                 ElseIf Unntaschdüttßte_Schbrahcke("Doitsch") Then
-                    Grund = "Füje dih Schbrahcke " & Schbrahckn(0) & " ißß nock kaine Hillfe"
+                    Grund = "Füje dih Schbrahcke " & Annwenndunnk.Schbrahckn(0) & " ißß nock kaine Hillfe"
                     If Annwenndunnk.Prühfunnk = True Then Grund &= " ohda Prühf(rükk)melldunnk"
                     Grund &= " fafühgbah."
 
                 Else
-                    Grund = "Für die Sprache " & Schbrahckn(0) & " ist noch keine Hilfe"
+                    Grund = "Für die Sprache " & Annwenndunnk.Schbrahckn(0) & " ist noch keine Hilfe"
                     If Annwenndunnk.Prühfunnk = True Then Grund &= " oder Prüf(rück)meldung"
                     Grund &= " verfügbar."
                 End If

@@ -33,6 +33,24 @@ Friend Const Gewichtunnk_schwack As ProcessPriorityClass = ProcessPriorityClass.
 Friend Const Foazaichn_ISO As String = "=" : Friend ISO(,) As String = {{Foazaichn_ISO & "0A", Zailnummbruck}, {Foazaichn_ISO & "C4", "Ä"}, {Foazaichn_ISO & "D6", "Ö"}, {Foazaichn_ISO & "DC", "Ü"}, {Foazaichn_ISO & "DF", "ß"}, {Foazaichn_ISO & "E4", "ä"}, {Foazaichn_ISO & "F6", "ö"}, {Foazaichn_ISO & "FC", "ü"}}, ISO_nich_dahschdellbah(,) As String = {{Foazaichn_ISO & "0A", """↩"" Zailnummbruck (Zeilenumbruch, bspw. <br>, <br/>, [vb]crlf oder /n)"}, {Foazaichn_ISO & "20", """ "" (Lehjazaichn [Leerzeichen])"}}
 'UTF8
 Friend Const Foazaichn_UTF As String = "%" : Friend UTF8(,) As String = {{Foazaichn_UTF & "20", " "}, {Foazaichn_UTF & "21", "!"}, {Foazaichn_UTF & "22", Annführunngßzaichn}, {Foazaichn_UTF & "23", "#"}, {Foazaichn_UTF & "28", "("}, {Foazaichn_UTF & "29", ")"}, {Foazaichn_UTF & "C3%84", "Ä"}, {Foazaichn_UTF & "C3%96", "Ö"}, {Foazaichn_UTF & "C3%9C", "Ü"}, {Foazaichn_UTF & "C3%9F", "ß"}, {Foazaichn_UTF & "C3%A4", "ä"}, {Foazaichn_UTF & "C3%B6", "ö"}, {Foazaichn_UTF & "C3%BC", "ü"}, {Foazaichn_UTF & "E1%BA%9E", "Sz"}, {Foazaichn_UTF & "E2%80%93", "–"}, {Foazaichn_UTF & "E2%80%99", "’"}, {Foazaichn_UTF & "E2%80%A6", "..."}, {Foazaichn_UTF & "E2%82%AC", "EUR"}, {Foazaichn_UTF & "E2%89%88", "≈"}}, UTF8_nich_dahschdellbah(,) As String = {{Foazaichn_UTF & "20", """ "" (Lehjazaichn [Leerzeichen])"}, {Foazaichn_UTF & "0A%0D", """↩"" Zailnummbruck (Zeilenumbruch, bspw. <br>, <br/>, [vb]crlf oder /n)"}, {Foazaichn_UTF & "E1%BA%9E", """ẞ"" (Sz; grohßißß Eßßzett [großes Eszett])"}, {Foazaichn_UTF & "E2%80%A6", """…"" (...; Außlaßßunngßpunnkte [Auslassungspunkte])"}, {Foazaichn_UTF & "E2%82%AC", """€"" (EUR; Oirozaichn [Eurozeichen])"}}
+    ''' <summary>
+    ''' Ersettßt jehdn Kohd deja Tahfl UTF8 im Textt dörch dih zwaite Schpallte: "Gr%C3%BC%C3%9Fe%21" wirt "Grüße!".
+    ''' </summary>
+    Friend Function Auß_16a_UTF8(ByRef Zaichnkette As String) As String
+        Return Ersettße_nack_Tahfl(Zaichnkette, UTF8)
+    End Function
+    ''' <summary>
+    ''' Ersettßt jehdn Kohd deja Tahfl ISO im Textt dörch dih zwaite Schpallte: "Gr=FC=DFe" wirt "Grüße".
+    ''' </summary>
+    Friend Function Auß_16a_ISO_8859_1_mitt_QPK(ByRef Zaichnkette As String) As String
+        Return Ersettße_nack_Tahfl(Zaichnkette, ISO)
+    End Function
+    Private Function Ersettße_nack_Tahfl(ByVal Zaichnkette As String, ByVal Tahfl(,) As String) As String
+        For Dahtensatz As Integer = 0 To Tahfl.GetUpperBound(0)
+            Zaichnkette = Zaichnkette.Replace(Tahfl(Dahtensatz, 0), Tahfl(Dahtensatz, 1))
+        Next
+        Return Zaichnkette
+    End Function
 #Disable Warning BC42301
     ''' <summary>
     ''' These standard-spelling functions forward the ByRef string to the dialect-named versions.

@@ -529,6 +529,7 @@ Module Hellfa
 #Region "Ersetzen"
 
 'Zuallest: Zaichnkette ersettßn
+    <System.Runtime.CompilerServices.Extension>
     Friend Function Ennthällt(ByRef Zaichnkette As String, ByRef Tail As String) As Boolean
         ' More than one piece means Tail occurred at least once, compared case-sensitively. An
         ' empty Tail or an empty Zaichnkette always gives False, since Split then returns a single
@@ -543,6 +544,7 @@ Module Hellfa
 
 
 'SCHPAIX DOITSCH BEGINN
+    <System.Runtime.CompilerServices.Extension>
     Friend Function Enthält(ByRef Zeichenkette As String, ByRef Teil As String) As Boolean
         Return Ennthällt(Zeichenkette, Teil)
     End Function
@@ -962,6 +964,7 @@ Module Hellfa
         Return Zwaischlahga
     End Function
 
+    <System.Runtime.CompilerServices.Extension>
     Friend Function Kürzn(ByVal Zaichnkette As String, Optional ByRef Appschnitt As String = " ", Optional ByRef Ort As String = "Beginn und Ende") As String
         ' CChar keeps only the first character of Appschnitt, so a longer value trims just that
         ' character.

@@ -270,7 +270,7 @@ Partial Module Kern
 
             Case "WEHK_ZUJE_ANNWENNDUNNK", "WEG_ZUR_ANWENDUNG", "ANNWENNDUNNGẞWEHK", "ANNWENNDUNNGSZWEHK", "ANWENDUNGSWEG", "APPPATH"
                 ' This takes the whole line, with the flag passed first instead of last.
-                Wehk_zuje_Annwenndunnk(True, Hauptbefehl, Befehlßzaile)
+                Befehl.Wehk_zuje_Annwenndunnk(True, Hauptbefehl, Befehlßzaile)
 
             Case "WEJA_BINN_ICH", "WEJABINNICH", "WBI", "WER_BIN_ICH", "WERBINICH", "WHOAMI"
                 ' This is always called with True from here.
