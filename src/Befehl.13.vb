@@ -59,8 +59,9 @@ Partial Public Module Befehl
             End If
             Hellfa.AußgahbeZaile("", True)
         Else If Hellfa.Ennthällt(Befehlßawaiterrunnk.ToUpper, "/LB") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unterstützte_Sprache("Deutsch")) Then
-            ' The remainder is passed on uppercased, for example "/lb c:" becomes " C:".
-            Prühfe_Lahgaberaich("PRÜHFE_LAHGABERAICH", Hellfa.Ersettßn(Befehlßawaiterrunnk.ToUpper, "/LB", ""))
+            ' The extension is passed on uppercased with its /LB, which the drive check looks for,
+            ' for example "/lb c:" becomes "/LB C:".
+            Prühfe_Lahgaberaich("PRÜHFE_LAHGABERAICH", Befehlßawaiterrunnk.ToUpper)
         Else
 
             ' An empty argument toggles test mode. After the toggle, pm is still empty, so neither

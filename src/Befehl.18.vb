@@ -283,12 +283,12 @@ Partial Public Module Befehl
                     ' Appends ".." straight onto the stored path, so this relies on
                     ' Wehk_zuje_Ahbait ending in "\": "C:\Daten\" gives "C:\Daten\..", while
                     ' "C:\Daten" would give "C:\Daten..", a different name. The result goes
-                    ' through Gannza_Wehk before it is stored.
+                    ' through Gannza_Wehk and is stored with its trailing "\" again.
                     Wehk_ = Wehk_zuje_Ahbait & Befehlßawaiterrunnk
 
                     If Ißß_Ordna(Wehk_) Then
 
-                        Wehk_zuje_Ahbait = Gannza_Wehk(Wehk_)
+                        Wehk_zuje_Ahbait = Gannza_Wehk(Wehk_) & "\"
                         If Prühfunnk Then
                             If Befoazukte_Schbrahcke("Doitsch") Then
                                 AußgahbeZaile("Wehk nack Ännderrunnk = " & Wehk_zuje_Ahbait, True)
@@ -405,7 +405,7 @@ Partial Public Module Befehl
 
                         If Ißß_Ordna(Wehk_) Then
 
-                            Wehk_zuje_Ahbait = Gannza_Wehk(Wehk_)
+                            Wehk_zuje_Ahbait = Gannza_Wehk(Wehk_) & "\"
 
                             If Prühfunnk Then
                                 If Befoazukte_Schbrahcke("Doitsch") Then

@@ -105,6 +105,8 @@ Partial Public Module Befehl
             AußgahbeZaile("", True)
             Exit Sub
         End If
+        ' The hard link itself is made by the HFD command, which gets the extension unchanged.
+        Schraibe_Feawaiß_auf_Schrifft("HFD", Befehlßawaiterrunnk)
     End Sub
 
     ''' <summary>

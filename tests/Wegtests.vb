@@ -1,0 +1,33 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>Changing folders several times in a row, PRÜHFE /LB and HF (issue 5).</summary>
+Public Class Wegtests
+
+    <Fact>
+    Public Sub WAE_wechselt_mehrmals_hin_und_zurueck()
+        Dim Ordner = Lauf.NeuerOrdner()
+        Directory.CreateDirectory(Path.Combine(Ordner, "sub", "inner"))
+        Dim Erg = Lauf.Tippe("WÄ " & Ordner, "WÄ sub", "OW inner", "WZ", "WÄ ..", "CD ..", "WZ", "WÄ sub", "NO x").Ausgabe
+        Assert.Contains(">" & Ordner & "/sub/inner" & vbLf, Erg)
+        Assert.Contains(">" & Ordner & vbLf, Erg)
+        Assert.DoesNotContain("Wehk nich jefunndn.", Erg)
+        Assert.True(Directory.Exists(Path.Combine(Ordner, "sub", "x")))
+    End Sub
+
+    <Fact>
+    Public Sub PRUEHFE_LB_prueft_den_Lagerbereich()
+        Assert.Contains(">Der Typ des Dateisystems ist ", Lauf.Tippe("PRÜHFE /LB C:").Ausgabe)
+    End Sub
+
+    <Fact>
+    Public Sub HF_legt_einen_festen_Verweis_an_und_zeigt_ohne_Angabe_die_Hilfe()
+        Dim Ordner = Lauf.NeuerOrdner()
+        File.WriteAllText(Path.Combine(Ordner, "alt.txt"), "x")
+        Dim Erg = Lauf.Starte({"HF neu.txt alt.txt", "HF"}, Ordner:=Ordner).Ausgabe
+        File.AppendAllText(Path.Combine(Ordner, "neu.txt"), "y")
+        Assert.Equal("xy", File.ReadAllText(Path.Combine(Ordner, "alt.txt")))
+        Assert.Contains(">Mitt dihsemm Befehl könnenn auf Dattaisißßtehmehbenne u.a. hahte", Erg)
+    End Sub
+
+End Class
