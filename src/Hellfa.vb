@@ -737,9 +737,9 @@ Module Hellfa
 ' Quähle-Appschnitt: FUI.Fenna.Fennstaramm.esgn
     Friend Function Ißß_Hauptordna(ByRef Zihlort As String) As Boolean
         ' The second-to-last character is read, so a drive root is expected with its trailing
-        ' slash, as in "C:\". Strings shorter than two characters raise
-        ' ArgumentOutOfRangeException. "And" does not short-circuit, so Ißß_Ordna always runs.
-        Dim Zaichn As String = Zihlort.Substring(Zihlort.Length - 2, 1)
+        ' slash, as in "C:\". A one-character root such as "/" is read at its only character.
+        ' "And" does not short-circuit, so Ißß_Ordna always runs.
+        Dim Zaichn As String = Zihlort.Substring(Math.Max(Zihlort.Length - 2, 0), 1)
         If Ißß_Ordna(Zihlort) And Zaichn = ":" Then
             Return True
         Else

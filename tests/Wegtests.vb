@@ -1,17 +1,18 @@
 Imports System.IO
 Imports Xunit
 
-''' <summary>Changing folders several times in a row, PRÜHFE /LB and HF (issue 5).</summary>
+''' <summary>Changing folders several times in a row and to the root, PRÜHFE /LB and HF (issue 5).</summary>
 Public Class Wegtests
 
     <Fact>
     Public Sub WAE_wechselt_mehrmals_hin_und_zurueck()
         Dim Ordner = Lauf.NeuerOrdner()
         Directory.CreateDirectory(Path.Combine(Ordner, "sub", "inner"))
-        Dim Erg = Lauf.Tippe("WÄ " & Ordner, "WÄ sub", "OW inner", "WZ", "WÄ ..", "CD ..", "WZ", "WÄ sub", "NO x").Ausgabe
+        Dim Erg = Lauf.Tippe("WÄ " & Ordner, "WÄ sub", "OW inner", "WZ", "WÄ ..", "CD ..", "WZ", "WÄ sub", "NO x", "WÄ \", "WZ").Ausgabe
         Assert.Contains(">" & Ordner & "/sub/inner" & vbLf, Erg)
         Assert.Contains(">" & Ordner & vbLf, Erg)
         Assert.DoesNotContain("Wehk nich jefunndn.", Erg)
+        Assert.Contains(vbLf & "/>/" & vbLf, Erg)
         Assert.True(Directory.Exists(Path.Combine(Ordner, "sub", "x")))
     End Sub
 
