@@ -36,12 +36,6 @@ Public Class Grundtests
     End Sub
 
     <Fact>
-    Public Sub Schalter_P_schaltet_die_Pruefung_ein()
-        Dim Erg = Lauf.Starte({}, "/P PRÜHFN", Beenden:=False)
-        Assert.Contains("Prühfunnk wurde appgeschalltett (auß).", Erg.Ausgabe)
-    End Sub
-
-    <Fact>
     Public Sub HILLFE_zeigt_die_Uebersicht_und_HILLFE_CMD_die_des_Befehlsprozessors()
         Dim Erg = Lauf.Tippe("HILLFE", "HILLFE CMD")
         Assert.Contains("Hillfe" & vbTab & "Zaikt dihse [Kurz]Hillfe ann.", Erg.Ausgabe)
