@@ -23,17 +23,19 @@ Public Class Befehlsprozessortests
         Dim Ordner = Lauf.NeuerOrdner()
         Directory.CreateDirectory(Path.Combine(Ordner, "Unterordner"))
         File.WriteAllText(Path.Combine(Ordner, "b.txt"), "12345")
-        Dim Erg = Lauf.Tippe("ORDNA", "OZ " & Ordner, "A " & Ordner).Ausgabe
+        Dim Erg = Lauf.Tippe("ORDNA", "OZ " & Ordner, "A " & Ordner, "WÄ " & Ordner, "ORDNA").Ausgabe
         Assert.Matches(">Anngezaikt amm: \d\d\.\d\d\.\d{4} \d\d:\d\d:\d\d,\d\d", Erg)
         Assert.Contains("Befehlemmfnnga.exe", Erg)
-        Assert.Equal(2, Regex.Matches(Erg, "<DIR>          Unterordner\n.* 5 b\.txt\n +1 Datei\(en\), +5 Bytes\n +3 Verzeichnis\(se\), +[\d.]+ Bytes frei").Count)
+        Assert.DoesNotContain("Unfinished", Erg)
+        Assert.Equal(3, Regex.Matches(Erg, "<DIR>          Unterordner\n.* 5 b\.txt\n +1 Datei\(en\), +5 Bytes\n +3 Verzeichnis\(se\), +[\d.]+ Bytes frei").Count)
     End Sub
 
     <Fact>
-    Public Sub NO_legt_einen_Ordner_an()
+    Public Sub NO_legt_einen_Ordner_an_auch_neben_einem_gleich_beginnenden()
         Dim Ordner = Lauf.NeuerOrdner()
-        Lauf.Tippe("WÄ " & Ordner, "NO Neu")
-        Assert.True(Directory.Exists(Path.Combine(Ordner, "Neu")))
+        Lauf.Tippe("WÄ " & Ordner, "NO Neu", "NO Neu2")
+        Assert.Equal({"Neu", "Neu2"}, Directory.GetDirectories(Ordner).Select(AddressOf Path.GetFileName).OrderBy(Function(N) N))
+        Assert.Empty(Directory.GetFileSystemEntries(Path.Combine(Ordner, "Neu")))
     End Sub
 
     <Fact>
@@ -59,12 +61,12 @@ Public Class Befehlsprozessortests
     End Sub
 
     <Fact>
-    Public Sub UB_KOHPIHRE_BEWEHGE_mit_Leerzeichen_in_Anfuehrungszeichen()
+    Public Sub UB_KOHPIHRE_BEWEHGE_mit_Leerzeichen_in_Anfuehrungszeichen_und_Apostroph()
         Dim Ordner = Lauf.NeuerOrdner()
         File.WriteAllText(Path.Combine(Ordner, "a.txt"), "Inhalt")
-        Lauf.Starte({"UB ""a.txt"" ""b c.txt""", "KOHPIHRE ""b c.txt"" d.txt", "BEWEHGE d.txt e.txt"}, Ordner:=Ordner)
-        Assert.Equal({"b c.txt", "e.txt"}, Directory.GetFiles(Ordner).Select(AddressOf Path.GetFileName).OrderBy(Function(N) N))
-        Assert.Equal("Inhalt", File.ReadAllText(Path.Combine(Ordner, "e.txt")))
+        Lauf.Starte({"UB ""a.txt"" ""b c.txt""", "KOHPIHRE ""b c.txt"" d.txt", "BEWEHGE d.txt e.txt", "UB e.txt Peter's.txt"}, Ordner:=Ordner)
+        Assert.Equal({"Peter's.txt", "b c.txt"}, Directory.GetFiles(Ordner).Select(AddressOf Path.GetFileName).OrderBy(Function(N) N, StringComparer.Ordinal))
+        Assert.Equal("Inhalt", File.ReadAllText(Path.Combine(Ordner, "Peter's.txt")))
     End Sub
 
     <Fact>
