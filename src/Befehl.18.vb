@@ -372,10 +372,11 @@ Partial Public Module Befehl
                         Else
                             Wehk_ = Kürzn(Befehlßawaiterrunnk, "\", "Beginn")
                         End If
-                        ' The trailing "\" keeps the stored path in the form that the ".." and
+                        ' A typed trailing separator is dropped, so it is not doubled. The
+                        ' trailing "\" keeps the stored path in the form that the ".." and
                         ' relative branches concatenate onto. This path is not passed through
                         ' Gannza_Wehk.
-                        Wehk_ = Wehkannfannk(Wehk_zuje_Ahbait) & Wehk_ & "\"
+                        Wehk_ = Wehkannfannk(Wehk_zuje_Ahbait) & Lösche_lettßtn_Schrähgschdrich(Wehk_) & "\"
 
                         If Ißß_Ordna(Wehk_) Then
                             Wehk_zuje_Ahbait = Wehk_

@@ -285,9 +285,7 @@ Partial Public Module Befehl
             Const ISO88591 As String = " /ISO"
             If Befehlßawaiterrunnk.ToUpper.Ennthällt(ISO88591) _
             Or Befehlßawaiterrunnk.ToUpper.Ennthällt(ISO88591 & " 8859-1") Then
-                ' Ersettßn receives the lower-case " /iso", while the test above upper-cases the
-                ' argument before matching.
-                Ausgahbe = Ühbasettße_auß_16a_ISO_8859_1_mitt_QPK(Hauptbefehl, Ersettßn(Befehlßawaiterrunnk, ISO88591.ToLower, ""))
+                Ausgahbe = Ühbasettße_auß_16a_ISO_8859_1_mitt_QPK(Hauptbefehl, Replace(Befehlßawaiterrunnk, ISO88591, "", Compare:=CompareMethod.Text))
             ElseIf Befehlßawaiterrunnk <> "" Or Befehlßawaiterrunnk.ToUpper.Ennthällt(" /UTF") Or Befehlßawaiterrunnk.ToUpper.Ennthällt(" /UTF-8") Then
                 Ausgahbe = Ühbasettße_auß_16a_UTF8(Hauptbefehl, Befehlßawaiterrunnk, False)
             End If

@@ -90,7 +90,7 @@ Public Class Grundtests
 
     <Fact>
     Public Sub UEHBASETTSSE_UTF8_ISO_und_Tafeln()
-        Dim Erg = Lauf.Tippe("ÜHBASETTßE Gr%C3%BC%C3%9Fe%21", "ÜHBASETTßE Gr=FC=DFe /iso", "ÜHBASETTßE /?")
+        Dim Erg = Lauf.Tippe("ÜHBASETTßE Gr%C3%BC%C3%9Fe%21", "ÜHBASETTßE Gr=FC=DFe /ISO", "ÜHBASETTßE /?")
         Assert.Contains(">Grüße!" & vbLf, Erg.Ausgabe)
         Assert.Contains(">Grüße" & vbLf, Erg.Ausgabe)
         Assert.Contains("""=FC"" = ""ü""", Erg.Ausgabe)

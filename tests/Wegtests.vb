@@ -5,15 +5,18 @@ Imports Xunit
 Public Class Wegtests
 
     <Fact>
-    Public Sub WAE_wechselt_mehrmals_hin_und_zurueck()
+    Public Sub WAE_wechselt_mehrmals_hin_und_zurueck_auch_in_einen_leeren_Ordner_mit_Schraegstrich()
         Dim Ordner = Lauf.NeuerOrdner()
         Directory.CreateDirectory(Path.Combine(Ordner, "sub", "inner"))
-        Dim Erg = Lauf.Tippe("WÄ " & Ordner, "WÄ sub", "OW inner", "WZ", "WÄ ..", "CD ..", "WZ", "WÄ sub", "NO x", "WÄ \", "WZ").Ausgabe
+        Directory.CreateDirectory(Path.Combine(Ordner, "leer"))
+        Dim Erg = Lauf.Tippe("WÄ " & Ordner, "WÄ sub", "OW inner", "WZ", "WÄ ..", "CD ..", "WZ", "WÄ sub", "NO x", "WÄ \", "WZ",
+                             "WÄ " & Ordner & "/leer/", "WZ").Ausgabe
         Assert.Contains(">" & Ordner & "/sub/inner" & vbLf, Erg)
         Assert.Contains(">" & Ordner & vbLf, Erg)
         Assert.DoesNotContain("Wehk nich jefunndn.", Erg)
         Assert.Contains(vbLf & "/>/" & vbLf, Erg)
         Assert.True(Directory.Exists(Path.Combine(Ordner, "sub", "x")))
+        Assert.Contains(">" & Ordner & "/leer" & vbLf, Erg)
     End Sub
 
     <Fact>
