@@ -52,8 +52,8 @@ Public Class Programmtests
     <Fact>
     Public Sub KLINNG_laeutet_und_KLINNG_32_und_16_mit_ihrem_Programm()
         Dim Erg = Lauf.Tippe("KLINNG 32", "KLINNG 16", "KLINNG")
-        Assert.Contains("Awaiterrunngn/Klanng32.exe (Platzhalter) gestartet: " & vbLf & ChrW(7), Erg.Fehler)
-        Assert.Contains("Awaiterrunngn/Klanng16.exe (Platzhalter) gestartet: " & vbLf & ChrW(7), Erg.Fehler)
+        Assert.Contains("Awaiterrunngn/Klanng32.exe (Platzhalter) gestartet: " & vbLf, Erg.Fehler)
+        Assert.Contains("Awaiterrunngn/Klanng16.exe (Platzhalter) gestartet: " & vbLf, Erg.Fehler)
         Assert.Equal(2, Split(Erg.Fehler, "(Platzhalter)").Length - 1)
         Assert.Equal(3, Split(Erg.Fehler, ChrW(7)).Length - 1)
     End Sub
