@@ -169,8 +169,9 @@ Partial Public Module Befehl
 
         If Befehlßawaiterrunnk = "" Then
             ' Without a parameter, lists every file in the working folder; for a working folder
-            ' C:\Daten the command is "ATTRIB C:\Daten\*.*".
-            Call Cmd_Appahbaitunnk("ATTRIB " & Annwenndunnk.Wehk_zuje_Ahbait & "\*.*", True, ProcessPriorityClass.Normal)
+            ' C:\Daten the command is "ATTRIB "C:\Daten\*.*"", quoted so that a space in the path
+            ' stays part of it.
+            Call Cmd_Appahbaitunnk("ATTRIB """ & Annwenndunnk.Wehk_zuje_Ahbait & "\*.*""", True, ProcessPriorityClass.Normal)
         Else
             If Annwenndunnk.Prühfunnk Then
                 ' The parameter is appended unchanged, so paths and switches follow ATTRIB's own

@@ -27,10 +27,11 @@ Partial Public Module Befehl
             Exit Sub
         End If
 
-        ' The fixed name is passed instead of the typed alias because the listing routine checks
-        ' its own alias list again, and "DIR", "O" and the others are not on it. This only passes
-        ' that check while "Doitsch" is supported.
-        Ordnainnhallt_annzaign("ORDNAINNHALLT_ANNZAIGN", Befehlßawaiterrunnk)
+        ' A fixed name is passed instead of the typed alias because the listing routine checks
+        ' its own alias list again, and "DIR", "O" and the others are not on it. The dialect name
+        ' passes that check while "Doitsch" is supported, the standard one while only "Deutsch"
+        ' is.
+        Ordnainnhallt_annzaign(If(Unntaschdüttßte_Schbrahcke("Doitsch"), "ORDNAINNHALLT_ANNZAIGN", "ORDNERINHALT_ANZEIGEN"), Befehlßawaiterrunnk)
     End Sub
 
 #Disable Warning BC40008 ' Typ oder Element ist veraltet.
@@ -80,10 +81,11 @@ Partial Public Module Befehl
            (Hauptbefehl = "NOIJA_ORDNA" And (Unntaschdüttßte_Schbrahcke("Doitsch") And Unntaschdüttßte_Schbrahcke("Röhmisch"))) Or
            (Hauptbefehl = "NEUER_ORDNER" And (Unterstützte_Sprache("Deutsch") And Unntaschdüttßte_Schbrahcke("Röhmisch"))) Or
            (Hauptbefehl = "NO" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch"))) Or
-           (Hauptbefehl = "MKDIR" And (Unntaschdüttßte_Schbrahcke("Ännglisch") And Unntaschdüttßte_Schbrahcke("Röhmisch"))) Or
-           (Hauptbefehl = "MD" And (Unntaschdüttßte_Schbrahcke("Ännglisch") And Unntaschdüttßte_Schbrahcke("Röhmisch"))) Then
+           (Hauptbefehl = "MKDIR" And (Unntaschdüttßte_Schbrahcke("Ännglisch") Or Unntaschdüttßte_Schbrahcke("Röhmisch"))) Or
+           (Hauptbefehl = "MD" And (Unntaschdüttßte_Schbrahcke("Ännglisch") Or Unntaschdüttßte_Schbrahcke("Röhmisch"))) Then
         Else
             Nich_unntaschdüttßta_Befehl(Hauptbefehl)
+            Exit Sub
         End If
 
         ' An empty argument always ends here, so MKDIR never runs without a name.

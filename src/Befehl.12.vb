@@ -39,7 +39,7 @@ Partial Public Module Befehl
 
     '====================================================================================================
     ' Info-Auuhsgabe: Ordna_änndann
-    If ((Befehlßawaiterrunnk = "" Or Befehlßawaiterrunnk = "/?") Or (Befehlßawaiterrunnk.ToUpper = "/H" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch") Or Unntaschdüttßte_Schbrahcke("Ännglisch"))) Or _
+    If ((Befehlßawaiterrunnk = "" And Hauptbefehl <> "CHDIR" And Hauptbefehl <> "CD" Or Befehlßawaiterrunnk = "/?") Or (Befehlßawaiterrunnk.ToUpper = "/H" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch") Or Unntaschdüttßte_Schbrahcke("Ännglisch"))) Or _
         (Befehlßawaiterrunnk.ToUpper = "/HILLFE" And Unntaschdüttßte_Schbrahcke("Doitsch")) Or (Befehlßawaiterrunnk.ToUpper = "/HILFE" And Unterstützte_Sprache("Deutsch")) _
         ) Then                                             'Doitsch/Orraächdisch, Deutsch, Ännglisch
 
@@ -48,7 +48,7 @@ Partial Public Module Befehl
         ' The dialect text is chosen first whenever it is preferred, even if standard German is
         ' also preferred.
         AußgahbeZaile("OW, WO" & vbTab & "Soll dehn Ordna wekkßln (sihe auck WW-Befehl).", True)
-      ElseIf Bevorzugte_Sprache("Deutsch") Then
+      ElseIf Bevorzugte_Sprache("Deutsch") And Not Unntaschdüttßte_Schbrahcke("Ännglisch") Then
         AusgabeZeile("OW, WO" & vbTab & "Soll den Ordner wechseln (siehe auch WW-Befehl).", True)
       ElseIf (Bevorzugte_Sprache("Deutsch") And (Unntaschdüttßte_Schbrahcke("Ännglisch") Or Unntaschdüttßte_Schbrahcke("Englisch"))) Then
         AusgabeZeile("OW, WO" & vbTab & "Soll den Ordner wechseln (siehe auch DOS-/Unix-Befehl ‚CD‘).", True)

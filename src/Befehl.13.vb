@@ -200,7 +200,7 @@ Partial Public Module Befehl
             Else If Hellfa.Bevorzugte_Sprache("Deutsch") Then
                 Hellfa.AusgabeZeile("Ändert die beforzugte Sprache oder zeigt sie an.", True)
                 Hellfa.AusgabeZeile(" Beispiel: Spr[ache] Deutsch", True)
-            Else If Hellfa.Unntaschdüttßte_Schbrahcke("Ännglisch") Or Hellfa.Unterstützte_Sprache("Englisch") Or Hellfa.Befoazukte_Schbrahcke("English") Then
+            Else If Hellfa.Befoazukte_Schbrahcke("Ännglisch") Or Hellfa.Bevorzugte_Sprache("Englisch") Or Hellfa.Befoazukte_Schbrahcke("English") Then
                 Hellfa.AußgahbeZaile("Changed favorite language or displays.", True)
                 Hellfa.AußgahbeZaile(" example: lang[uage] English", True)
             Else
@@ -264,7 +264,8 @@ Partial Public Module Befehl
 
                     ' The other languages are placed from index 1 on, behind the new preferred
                     ' one. Example: {"Doitsch","Deutsch","English"} with the argument "English"
-                    ' gives andre = {"Doitsch","Deutsch",Nothing}, and Schbrahckn then begins
+                    ' gives andre = {"Doitsch","Deutsch"} (Felltlännge gives the last index, so
+                    ' andre has one slot less than Schbrahckn), and Schbrahckn becomes
                     ' {"English","Doitsch","Deutsch"}.
                     indx = 2
                     Dim sonstge_schbrahcke As String

@@ -127,10 +127,10 @@ Partial Module Befehl
             ' /DISKPART under Ännglisch alone. Anything else, including an empty extension, opens
             ' DiskMgmt.msc.
             If Befehlßawaiterrunnk.ToUpper = "/SCHRIFFTLICH" And Unntaschdüttßte_Schbrahcke("Doitsch") Or Befehlßawaiterrunnk.ToUpper = "/SCHRIFTLICH" And Unterstützte_Sprache("Deutsch") Or Befehlßawaiterrunnk.ToUpper = "/S" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch")) Or Befehlßawaiterrunnk.ToUpper = "/DISKPART" And Unntaschdüttßte_Schbrahcke("Ännglisch") Or Befehlßawaiterrunnk.ToUpper = "/DP" And Unntaschdüttßte_Schbrahcke("Ännglisch") Then
-                ' The nested routine receives "DISKPART", which it accepts only while both
-                ' Ännglisch and Röhmisch are supported. Without them, /S or /SCHRIFTLICH ends with
-                ' DISKPART reported as an unsupported command.
-                Schdahte_Dahtnträhgafawalltunnk_schrifftlich("DISKPART")
+                ' The nested routine checks the name again, so it receives one of its own names
+                ' that the supported languages accept: "SDTF" for Doitsch, "SDTV" for Deutsch,
+                ' else "DISKPART".
+                Schdahte_Dahtnträhgafawalltunnk_schrifftlich(If(Unntaschdüttßte_Schbrahcke("Doitsch"), "SDTF", If(Unterstützte_Sprache("Deutsch"), "SDTV", "DISKPART")))
             Else
                 Dahtnträhgafawalltunnk_Pfaad = Wehk_ühbasettßn("SystemRoot") + "\System32\"
                 Schdahte_Annwenndunnk(Dahtnträhgafawalltunnk_Pfaad + "DiskMgmt.msc", "gewöhnlich")

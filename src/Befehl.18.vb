@@ -212,14 +212,14 @@ Partial Public Module Befehl
 
             ' In VB, And binds tighter than Or, so each help flag pairs only with its own
             ' language test. The tests are substring checks, so any argument containing "/H"
-            ' matches here when one of the three languages is supported, before the "/HELP"
-            ' test further down is reached. An empty argument also lands here, so the command
-            ' without an argument shows help and never changes the folder.
+            ' matches here when one of the three languages is supported, except "/HELP" and
+            ' "/HELLP", which go on to their own test further down. An empty argument also lands
+            ' here, so the command without an argument shows help and never changes the folder.
             If (Befehlßawaiterrunnk = "") Or
                Ennthällt(Befehlßawaiterrunnk, "/?") Or
                Ennthällt(Befehlßawaiterrunnk.ToUpper, "/HILLFE") And Unntaschdüttßte_Schbrahcke("Doitsch") Or
                Ennthällt(Befehlßawaiterrunnk.ToUpper, "/HILFE") And Unterstützte_Sprache("Deutsch") Or
-               Ennthällt(Befehlßawaiterrunnk.ToUpper, "/H") And (Unntaschdüttßte_Schbrahcke("Doitsch") Or
+               Ennthällt(Befehlßawaiterrunnk.ToUpper, "/H") And Not (Ennthällt(Befehlßawaiterrunnk.ToUpper, "/HELP") Or Ennthällt(Befehlßawaiterrunnk.ToUpper, "/HELLP")) And (Unntaschdüttßte_Schbrahcke("Doitsch") Or
                                                                 Unterstützte_Sprache("Deutsch") Or
                                                                 Unntaschdüttßte_Schbrahcke("Ännglisch")) Then
 

@@ -231,7 +231,7 @@ Partial Public Module Befehl
     Friend Sub Fensterbreite_ändern(
                       Optional ByRef Breite As Byte = 80)
 
-        Fennßtabraite_änndann(CStr(Breite))
+        Fennßtabraite_änndann("FENSTERBREITE_ÄNDERN", CStr(Breite))
 
     End Sub
 

@@ -32,6 +32,9 @@ Partial Public Module Befehl
                 Or (Hauptbefehl = "ERSTELLEHVD" And Unterstützte_Sprache("Deutsch")) _
                 Or (Hauptbefehl = "ERSTELLE_HVD" And Unterstützte_Sprache("Deutsch")) _
                 Or (Hauptbefehl = "ERSTELLE_HARTEN_VERWEIS_AUF_DATEI" And Unterstützte_Sprache("Deutsch")) _
+                Or (Hauptbefehl = "SCHRAIBE_HAHTN_FEAWAIẞ_AUF_DAHTAI" And Unntaschdüttßte_Schbrahcke("Doitsch")) _
+                Or (Hauptbefehl = "SCHRAIBE_HAHTN_FEAWAIß_AUF_DAHTAI" And Unntaschdüttßte_Schbrahcke("Doitsch")) _
+                Or (Hauptbefehl = "SCHRAIBE_HAHTN_FEAWAISZ_AUF_DAHTAI" And Unntaschdüttßte_Schbrahcke("Doitsch")) _
                 Or (Hauptbefehl = "SCHRAIBE_HAHTN_FEAWAIẞ_AUF_DATTAI" And Unntaschdüttßte_Schbrahcke("Doitsch")) _
                 Or (Hauptbefehl = "SCHRAIBE_HAHTN_FEAWAIß_AUF_DATTAI" And Unntaschdüttßte_Schbrahcke("Doitsch")) _
                 Or (Hauptbefehl = "SCHRAIBE_HAHTN_FEAWAISZ_AUF_DATTAI" And Unntaschdüttßte_Schbrahcke("Doitsch")) _
@@ -46,6 +49,7 @@ Partial Public Module Befehl
                 ' be upper case. Each dialect name is listed with ẞ, ß and SZ so every spelling of
                 ' the sharp s matches.
                 Nich_unntaschdüttßta_Befehl(Hauptbefehl)
+                Exit Sub
             End If
 
 

@@ -29,8 +29,9 @@ Partial Public Module Befehl
             Hauptbefehl = "LIST" And Unntaschdüttßte_Schbrahcke("Ännglisch") Or
             Hauptbefehl = "LS" And (Unntaschdüttßte_Schbrahcke("Ännglisch") Or Unntaschdüttßte_Schbrahcke("Röhmisch")) Then
             ' Passes one fixed command name in place of whichever alias was typed, so the listing
-            ' routine sees a single name for all of them.
-            Ordnainnhallt_annzaign("ORDNAINNHALLT_ANNZAIGN", Befehlßawaiterrunnk)
+            ' routine sees a single name for all of them: the dialect one while "Doitsch" is
+            ' supported, else the standard one.
+            Ordnainnhallt_annzaign(If(Unntaschdüttßte_Schbrahcke("Doitsch"), "ORDNAINNHALLT_ANNZAIGN", "ORDNERINHALT_ANZEIGEN"), Befehlßawaiterrunnk)
 
         Else
             ' Also reached when the alias exists but none of its languages is enabled.
@@ -67,10 +68,10 @@ Partial Public Module Befehl
 
             ' An empty extension counts as a help request. Because Or evaluates every alternative,
             ' ToUpper runs even when the empty check already matched, so the extension must not be
-            ' Nothing. /HELLP needs both the dialect and English enabled. Showing help does not
-            ' leave the method, so the Prühfunnk check below still runs.
+            ' Nothing. /HELLP needs both the dialect and English enabled. Showing help leaves the
+            ' method, so nothing is scheduled.
             If Befehlßawaiterrunnk = "" Or Befehlßawaiterrunnk = "/?" Or Befehlßawaiterrunnk.ToUpper = "/HILLFE" And Unntaschdüttßte_Schbrahcke("Doitsch") Or Befehlßawaiterrunnk.ToUpper = "/HILFE" And Unterstützte_Sprache("Deutsch") Or Befehlßawaiterrunnk.ToUpper = "/HELLP" And (Unntaschdüttßte_Schbrahcke("Ännglisch") And Unntaschdüttßte_Schbrahcke("Doitsch")) Or Befehlßawaiterrunnk.ToUpper = "/HELP" And Unntaschdüttßte_Schbrahcke("Ännglisch") Or
-            Befehlßawaiterrunnk.ToUpper = "/H" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch") Or Unntaschdüttßte_Schbrahcke("Ännglisch")) Then Cmd_Appahbaitunnk("SHUTDOWN -?", True, ProcessPriorityClass.Normal)
+            Befehlßawaiterrunnk.ToUpper = "/H" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch") Or Unntaschdüttßte_Schbrahcke("Ännglisch")) Then Cmd_Appahbaitunnk("SHUTDOWN -?", True, ProcessPriorityClass.Normal) : Exit Sub
 
             ' The actual command runs only when Prühfunnk is True. Otherwise it is reported as
             ' unfinished.
@@ -130,7 +131,7 @@ Partial Public Module Befehl
             Hauptbefehl = "SHUTDOWN" And (Unntaschdüttßte_Schbrahcke("Ännglisch") Or Unntaschdüttßte_Schbrahcke("Englisch") Or Unntaschdüttßte_Schbrahcke("English")) Then
 
             If Befehlßawaiterrunnk = "" Or Befehlßawaiterrunnk = "/?" Or Befehlßawaiterrunnk.ToUpper = "/HILLFE" And Unntaschdüttßte_Schbrahcke("Doitsch") Or Befehlßawaiterrunnk.ToUpper = "/HILFE" And Unterstützte_Sprache("Deutsch") Or Befehlßawaiterrunnk.ToUpper = "/HELLP" And (Unntaschdüttßte_Schbrahcke("Ännglisch") And Unntaschdüttßte_Schbrahcke("Doitsch")) Or Befehlßawaiterrunnk.ToUpper = "/HELP" And Unntaschdüttßte_Schbrahcke("Ännglisch") Or
-            Befehlßawaiterrunnk.ToUpper = "/H" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch") Or Unntaschdüttßte_Schbrahcke("Ännglisch")) Then Cmd_Appahbaitunnk("SHUTDOWN -?", True, ProcessPriorityClass.Normal)
+            Befehlßawaiterrunnk.ToUpper = "/H" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch") Or Unntaschdüttßte_Schbrahcke("Ännglisch")) Then Cmd_Appahbaitunnk("SHUTDOWN -?", True, ProcessPriorityClass.Normal) : Exit Sub
 
             If Annwenndunnk.Prühfunnk = True Then
 
@@ -184,7 +185,7 @@ Partial Public Module Befehl
             Hauptbefehl = "NS" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch")) Then
 
             If Befehlßawaiterrunnk = "" Or Befehlßawaiterrunnk = "/?" Or Befehlßawaiterrunnk.ToUpper = "/HILLFE" And Unntaschdüttßte_Schbrahcke("Doitsch") Or Befehlßawaiterrunnk.ToUpper = "/HILFE" And Unterstützte_Sprache("Deutsch") Or Befehlßawaiterrunnk.ToUpper = "/HELLP" And (Unntaschdüttßte_Schbrahcke("Ännglisch") And Unntaschdüttßte_Schbrahcke("Doitsch")) Or Befehlßawaiterrunnk.ToUpper = "/HELP" And Unntaschdüttßte_Schbrahcke("Ännglisch") Or
-            Befehlßawaiterrunnk.ToUpper = "/H" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch") Or Unntaschdüttßte_Schbrahcke("Ännglisch")) Then Cmd_Appahbaitunnk("SHUTDOWN -?", True, ProcessPriorityClass.Normal)
+            Befehlßawaiterrunnk.ToUpper = "/H" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch") Or Unntaschdüttßte_Schbrahcke("Ännglisch")) Then Cmd_Appahbaitunnk("SHUTDOWN -?", True, ProcessPriorityClass.Normal) : Exit Sub
 
             If Annwenndunnk.Prühfunnk = True Then
 

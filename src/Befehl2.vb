@@ -196,7 +196,7 @@ Partial Public Module Befehl
     ''' <remarks></remarks>
     Friend Sub Über(ByRef Hauptbefehl As String, Optional ByRef Befehlserweiterung As String = "")
         ' Stand: 6.3.2013
-        Ühba("ÜHBA", Befehlserweiterung)
+        Ühba("ÜBER", Befehlserweiterung)
     End Sub
 
     Friend Function Ühbasettße(ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "") As String

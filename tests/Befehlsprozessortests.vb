@@ -73,9 +73,12 @@ Public Class Befehlsprozessortests
     Public Sub AIG_zeigt_die_Eigenschaften()
         Dim Ordner = Lauf.NeuerOrdner()
         File.WriteAllText(Path.Combine(Ordner, ".versteckt"), "")
-        Dim Erg = Lauf.Starte({"AIG", "AIG .versteckt"}, Ordner:=Ordner).Ausgabe
+        Directory.CreateDirectory(Path.Combine(Ordner, "mit leer"))
+        File.WriteAllText(Path.Combine(Ordner, "mit leer", "eins.txt"), "")
+        Dim Erg = Lauf.Starte({"AIG", "AIG .versteckt", "WÄ " & Ordner & "/mit leer", "AIG"}, Ordner:=Ordner).Ausgabe
         Assert.Contains(">A              " & Lauf.Programmordner & "Befehlemmfnnga.exe", Erg)
         Assert.Contains(">A    H         " & Ordner & "/.versteckt", Erg)
+        Assert.Contains(">A              " & Ordner & "/mit leer/eins.txt", Erg)
     End Sub
 
     <Fact>
@@ -143,7 +146,9 @@ Public Class Befehlsprozessortests
 
     <Fact>
     Public Sub RUNNTAFAHN_plant_im_Pruefzustand_und_HF_APPBRECHN_bricht_ab()
-        Dim Erg = Lauf.Starte({"RUNNTAFAHN x", "HF_APPBRECHN", "HF_APPBRECHN"}, "/P")
+        Dim Erg = Lauf.Starte({"APPMELLDN", "NOISCHDAHDN /?", "RUNNTAFAHN /?", "RUNNTAFAHN x", "HF_APPBRECHN", "HF_APPBRECHN"}, "/P")
+        Assert.Equal(3, Split(Erg.Ausgabe, "SHUTDOWN [-L | -S | -R | -A]").Length - 1)
+        Assert.DoesNotContain("(1190)", Erg.Fehler)
         Assert.Contains("Herunterfahren in 60 Sekunden geplant", Erg.Ausgabe)
         Assert.Contains("Geplant war: Herunterfahren in 60 Sekunden. Dies wurde abgebrochen.", Erg.Ausgabe)
         Assert.Contains("da kein Herunterfahren ausgeführt wird.(1116)", Erg.Fehler)

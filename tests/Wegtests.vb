@@ -9,13 +9,14 @@ Public Class Wegtests
         Dim Ordner = Lauf.NeuerOrdner()
         Directory.CreateDirectory(Path.Combine(Ordner, "sub", "inner"))
         Directory.CreateDirectory(Path.Combine(Ordner, "leer"))
-        Dim Erg = Lauf.Tippe("WÄ " & Ordner, "WÄ sub", "OW inner", "WZ", "WÄ ..", "CD ..", "WZ", "WÄ sub", "NO x", "WÄ \", "WZ",
+        Dim Erg = Lauf.Tippe("WÄ " & Ordner, "WÄ sub", "OW inner", "WZ", "WÄ ..", "CD ..", "WZ", "WÄ sub", "CD", "NO x", "WÄ \", "WZ",
                              "WÄ " & Ordner & "/leer/", "WZ").Ausgabe
         Assert.Contains(">" & Ordner & "/sub/inner" & vbLf, Erg)
         Assert.Contains(">" & Ordner & vbLf, Erg)
         Assert.DoesNotContain("Wehk nich jefunndn.", Erg)
         Assert.Contains(vbLf & "/>/" & vbLf, Erg)
         Assert.True(Directory.Exists(Path.Combine(Ordner, "sub", "x")))
+        Assert.Contains(">" & Ordner & "/sub" & vbLf, Erg)
         Assert.Contains(">" & Ordner & "/leer" & vbLf, Erg)
     End Sub
 
