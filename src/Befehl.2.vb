@@ -47,9 +47,9 @@ Partial Public Module Befehl
 			Außgahbe("Soll daßß Fennßta wirklich geschloßßn werdn? Ja (j) ohda nain (n)? ", False)
 		Else : Ausgabe("Soll das Fenster wirklich geschlossen werden? Ja (j) oder nein (n)? ", False)
 		End If
-		Dim aingaff As String = Aingabe()
-		' ToUpper makes "j" and "J" both count. Any other answer, including an empty one, is
-		' reported as unsupported and leaves Annwenndunnk.Beenden unchanged.
+		Dim aingaff As String = If(Aingabe(), "")
+		' ToUpper makes "j" and "J" both count. Any other answer, including an empty one or the
+		' end of input, is reported as unsupported and leaves Annwenndunnk.Beenden unchanged.
 		If (aingaff.ToUpper() = "J") Then
 			Annwenndunnk.Beenden = True
 		ElseIf (aingaff.ToUpper() = "N") Then

@@ -1377,9 +1377,8 @@ Module Hellfa
             End If
         End If
 
-        ' At the end of input Aingahbe returns Nothing, and the ToUpper call below then raises
-        ' NullReferenceException.
-        An = Aingahbe()
+        ' At the end of input Aingahbe returns Nothing, which counts as an empty answer.
+        An = If(Aingahbe(), "")
 
         ' A blank line always follows a Schrifft prompt; for Ordna it follows only after "n".
         If Aht = "Schrifft" Then
@@ -1506,8 +1505,9 @@ Module Hellfa
             End If
             ' With the .NET Framework default UseShellExecute = True, FileName may also be a
             ' document, which opens in its associated program. Start returns without waiting for
-            ' the program to end.
+            ' the program to end. Dispose then only releases the handle; the program keeps running.
             Jeschdahltete_Annwenndunnk.Start()
+            Jeschdahltete_Annwenndunnk.Dispose()
 
         Catch Anngfühhrunngß As Win32Exception
 
@@ -1566,7 +1566,8 @@ Module Hellfa
 
 
         For Dahtensatzzaiga As Integer = 1 To Befehlßaufzählunnk.Length - 1  'Derr Dahtensatze wehrd bai dehn Middelwehrrt null (Dihsah Dahtensatze isset da Ahm-Ennde-Trennatohr, dih Kahde uni. Jeedar anndrah Dahtensatze isset eare Awaihderrunnktaail voam ehrsdän Dahtensatze an. Soua donn.)
-            Jeschdahltete_Annwenndunnk.StartInfo.Arguments = Befehlßaufzählunnk(Dahtensatzzaiga)
+            If Dahtensatzzaiga > 1 Then Jeschdahltete_Annwenndunnk.StartInfo.Arguments &= " "
+            Jeschdahltete_Annwenndunnk.StartInfo.Arguments &= Befehlßaufzählunnk(Dahtensatzzaiga)
         Next Dahtensatzzaiga
 
         ' Wehk and Annwenndunnkßnahme are joined without a separator, so Wehk must end with "\".

@@ -117,8 +117,15 @@ Partial Module Kern
             Winndohß_Vasjonn = Winndohß_Außgahbe()
             Select Case Winndohß_Vasjonn
                 Case "5.1"
-                    ' PriorityClass needs a running process, so it can only be set after Start.
-                    If Gewichtunnk <> ProcessPriorityClass.Normal Then Prozess.PriorityClass = Gewichtunnk
+                    ' PriorityClass needs a running process, so it can only be set after Start. If
+                    ' cmd has already exited, setting it throws, and the output is handled all the
+                    ' same.
+                    If Gewichtunnk <> ProcessPriorityClass.Normal Then
+                        Try
+                            Prozess.PriorityClass = Gewichtunnk
+                        Catch Beenndett As InvalidOperationException
+                        End Try
+                    End If
 
                 Case "6.1", "6.2"
 
@@ -140,14 +147,18 @@ Partial Module Kern
                     End If
             End Select
 
-            ' Outside test mode with Rükkmelldunnk = False, output is neither read nor awaited,
-            ' and the call returns while cmd may still run.
+            ' Outside test mode with Rükkmelldunnk = False, output is read in the background and
+            ' dropped, so cmd never blocks on a full pipe, and the call returns while cmd may
+            ' still run.
             If Not Annwenndunnk.Prühfunnk Then
                 If Rükkmelldunnk Then
                     ' ReadToEnd comes before WaitForExit. Waiting first can deadlock once the
                     ' child fills the output pipe.
                     AußgahbeZaile(Prozess.StandardOutput.ReadToEnd(), True)
                     Prozess.WaitForExit()
+                    Prozess.Dispose()
+                Else
+                    Prozess.BeginOutputReadLine()
                 End If
             Else
                 If Rükkmelldunnk Then
@@ -158,6 +169,7 @@ Partial Module Kern
                     Prozess.StandardOutput.ReadToEnd()
                 End If
                 Prozess.WaitForExit()
+                Prozess.Dispose()
             End If
 
         Catch Außnahme As System.ComponentModel.Win32Exception
@@ -234,11 +246,17 @@ Partial Module Kern
             Prozess.Start()
 
             ' If cmd has already exited, setting PriorityClass throws InvalidOperationException.
-            ' The output is then not read, and "" is returned.
-            If Gewichtunnk <> ProcessPriorityClass.Normal Then Prozess.PriorityClass = Gewichtunnk
+            ' The output is read all the same.
+            If Gewichtunnk <> ProcessPriorityClass.Normal Then
+                Try
+                    Prozess.PriorityClass = Gewichtunnk
+                Catch Beenndett As InvalidOperationException
+                End Try
+            End If
 
             Rükkgahbe = Prozess.StandardOutput.ReadToEnd()
             Prozess.WaitForExit()
+            Prozess.Dispose()
 
         Catch Außnahme As System.ComponentModel.Win32Exception
             If Annwenndunnk.Prühfunnk Then

@@ -28,8 +28,11 @@ Partial Friend Module Kern
         ' read follows a prompt.
         Befehlßzailndahschdellunnk()
         Do
-            ' Input is split on single spaces, so two spaces in a row give an empty element.
-            Dim Befehlßaußwahl_aufziele = Hellfa.Zealehge(Hellfa.Aingahbe, " ")
+            ' Input is split on single spaces, so two spaces in a row give an empty element. At
+            ' the end of input Aingahbe returns Nothing, and the loop ends.
+            Dim Zaile As String = Hellfa.Aingahbe
+            If Zaile Is Nothing Then Exit Do
+            Dim Befehlßaußwahl_aufziele = Hellfa.Zealehge(Zaile, " ")
             Befehlßaußwahl(Befehlßaußwahl_aufziele)
             Befehlßzailndahschdellunnk()
         Loop Until Annwenndunnk.Beenden
@@ -122,7 +125,8 @@ Partial Friend Module Kern
         ' split before any switch is tested.
         Hellfa.Trenne_Hauptbefehl_unnt_Eawaiterrunnk(Befehl_fonn_außn)
         ' The switches are searched in one joined line, so a switch is found wherever it stands,
-        ' not only as the first argument.
+        ' not only as the first argument. The test and no-end switches count only as whole words,
+        ' so a path such as "/Programme" switches nothing.
         Befehlßaufzählunng_in_Zaile = Hellfa.Übasettßte_Aufzählunng_inn_Zaile(Befehl_fonn_außn)
         ' The Doitsch form selects the dialect. The DEUTSCH form below switches to standard German
         ' instead.
@@ -170,16 +174,16 @@ Partial Friend Module Kern
         End If
         ' VB And binds tighter than Or, so each switch is paired only with its own language check.
         ' Neither operator short-circuits, so every alternative is evaluated.
-        If Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/PRÜHFM") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/PRÜFM") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/PRÜFN") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/PRÜFEN") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/PRÜFE") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/PRÜF") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/PRÜFUNG") And Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch") _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/PRÜHFN") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/PRÜHFUNNG") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/P") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) Then
+        If Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /PRÜHFM ") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /PRÜFM ") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /PRÜFN ") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /PRÜFEN ") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /PRÜFE ") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /PRÜF ") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /PRÜFUNG ") And Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch") _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /PRÜHFN ") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /PRÜHFUNNG ") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /P ") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) Then
             Annwenndunnk.Prühfunnk = True
             ' This runs after the language step, so a language switch in front has already been
             ' removed and the test switch can be in the main position.
@@ -193,13 +197,13 @@ Partial Friend Module Kern
         Annwenndunnk.Beenden = True
         ' The session ends by default. Only one of these switches clears the flag, and it is
         ' checked last so that language and test switches in front have already been stripped.
-        If Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/KAIN_ENDE") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/KEIN_ENDE") And Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch") _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/KE") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/K") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/OHNE_ENDE") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/OE") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
-        Or Hellfa.Ennthällt(Befehlßaufzählunng_in_Zaile.ToUpper, "/O") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) Then
+        If Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /KAIN_ENDE ") And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /KEIN_ENDE ") And Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch") _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /KE ") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /K ") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /OHNE_ENDE ") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /OE ") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) _
+        Or Hellfa.Ennthällt(" " & Befehlßaufzählunng_in_Zaile.ToUpper & " ", " /O ") And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unntaschdüttßte_Schbrahcke("Deutsch")) Then
             Annwenndunnk.Beenden = False
             If Annwenndunnk.Hauptbefehl.ToUpper = "/KAIN_ENDE" Or Annwenndunnk.Hauptbefehl.ToUpper = "/KEIN_ENDE" Or Annwenndunnk.Hauptbefehl.ToUpper = "/KE" Or Annwenndunnk.Hauptbefehl.ToUpper = "/K" Or Annwenndunnk.Hauptbefehl.ToUpper = "/OHNE_ENDE" Or Annwenndunnk.Hauptbefehl.ToUpper = "/OE" Or Annwenndunnk.Hauptbefehl.ToUpper = "/O" Then
                 Befehlßaufzählunng_in_Zaile = Hellfa.Lösche_Hauptbefehl_in_Befehlßzaile(Annwenndunnk.Hauptbefehl, Befehlßaufzählunng_in_Zaile)

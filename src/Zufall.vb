@@ -67,6 +67,7 @@ Public Module Zufall
                 Befehlßawaiterrunnk.ToUpper = "/FLIHSZKOMMA" And Unntaschdüttßte_Schbrahcke("Doitsch") Or
                 Befehlßawaiterrunnk.ToUpper = "/FLIEßKOMMA" And Unterstützte_Sprache("Deutsch") Or
                 Befehlßawaiterrunnk.ToUpper = "/FLIESZKOMMA" And Unterstützte_Sprache("Deutsch") Or
+                Befehlßawaiterrunnk.ToUpper = "/FLIESSKOMMA" And Unterstützte_Sprache("Deutsch") Or
                 Befehlßawaiterrunnk.ToUpper = "/D" And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch") Or Unntaschdüttßte_Schbrahcke("Ännglisch")) Or
                 Befehlßawaiterrunnk.ToUpper = "/DOPPL" And Unntaschdüttßte_Schbrahcke("Doitsch") Or
                 Befehlßawaiterrunnk.ToUpper = "/DOPPEL" And Unterstützte_Sprache("Deutsch") Or

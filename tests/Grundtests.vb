@@ -1,3 +1,4 @@
+Imports System.IO
 Imports Xunit
 
 ''' <summary>Jobs 1 to 11: start and end, help, about, languages, test mode, prompt, messages,
@@ -17,12 +18,19 @@ Public Class Grundtests
         Assert.Equal(3, Split(Erg.Ausgabe, "Soll daßß Fennßta wirklich").Length - 1)
         Assert.Contains("Dea follgnde Befehl ißß enntwehda falsch geschrihbm", Erg.Ausgabe)
         Assert.Contains("""vielleicht""", Erg.Ausgabe)
+        Dim Eingabeende = Lauf.Starte({"ENDE"}, Beenden:=False)
+        Assert.Contains("Soll daßß Fennßta wirklich geschloßßn werdn? Ja (j) ohda nain (n)? Dea follgnde Befehl", Eingabeende.Ausgabe)
+        Assert.DoesNotContain("Exception", Eingabeende.Roh & Eingabeende.Fehler)
     End Sub
 
     <Fact>
     Public Sub Ein_Befehl_von_aussen_laeuft_einmal_ohne_Gruss()
         Dim Erg = Lauf.Starte({}, "ZZ", Beenden:=False)
         Assert.Matches("^\d\n\n$", Erg.Ausgabe)
+        Dim Ordner = Lauf.NeuerOrdner()
+        Directory.CreateDirectory(Path.Combine(Ordner, "Probe", "Ordnung"))
+        Dim Pfad = Lauf.Starte({}, "OZ " & Ordner & "/Probe/Ordnung", Beenden:=False).Ausgabe
+        Assert.Matches("^Anngezaikt amm: (.|\n)* Bytes frei\n+$", Pfad)
     End Sub
 
     <Fact>

@@ -21,6 +21,7 @@ Public Class Programmtests
     <InlineData("RW", "Awaiterrunngn/Windows/WinNT/A5.1.x (32 Bit)/Rechnerwaltung.msc", "")>
     <InlineData("ROHSNWALLTE", "Awaiterrunngn/ReactOS/A0.4.8/Explorer.exe", "/REACTOS")>
     <InlineData("WALLTE", "Awaiterrunngn/Windows/WinNT/A6.1.x (64 Bit)/Explorer.exe", "")>
+    <InlineData("WALLTE a b", "Windows/Explorer.exe", "a b")>
     <InlineData("WALLTE /7Z", "Awaiterrunngn/7-Zipp übatrahgbah/A18.05/7-ZipPortable.exe", "")>
     <InlineData("SCHRAIBA", "Awaiterrunngn/ReactOS/A0.4.8/NotePad.exe", "")>
     <InlineData("NOTEPAD brief.txt", "Awaiterrunngn/ReactOS/A0.4.8/NotePad.exe", "brief.txt")>
