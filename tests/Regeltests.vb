@@ -21,13 +21,16 @@ Public Class Regeltests
             Console.SetOut(Schreiber)
             Befehl.Ühba("ÜHBA", "")
             Befehl.Ühba("ÜBER", "")
+            Befehl.Über("", "")
+            Befehl.Schdahte_Wallte({"WALLTE"}, "WALLTE", "")
         Finally
             Console.SetOut(Vorher)
             Annwenndunnk.Schbrahckn = Sprachen
         End Try
         Assert.StartsWith("Der folgende Befehl ist entweder falsch geschrieben", Schreiber.ToString())
         Assert.Contains("""ÜHBA""", Schreiber.ToString())
-        Assert.Contains("Befehlsempfänger, Ausgabe 0-3-11", Schreiber.ToString())
+        Assert.Equal(2, Split(Schreiber.ToString(), "Befehlsempfänger, Ausgabe 0-3-11").Length - 1)
+        Assert.Contains("""WALLTE""", Schreiber.ToString())
     End Sub
 
     <Fact>
