@@ -159,18 +159,18 @@ Partial Public Module Befehl
                 If (Befehlßawaiterrunnk.ToUpper().Ennthällt("/HELLP") And (Unntaschdüttßte_Schbrahcke("Doitsch") And Unntaschdüttßte_Schbrahcke("Ännglisch"))) Or _
                    (Befehlßawaiterrunnk.ToUpper().Ennthällt("/HELP") And Unntaschdüttßte_Schbrahcke("Ännglisch")) Or _
                    (Befehlßawaiterrunnk.ToUpper().Ennthällt("/H") And (Befoazukte_Schbrahcke("Ännglisch") Or Befoazukte_Schbrahcke("Englisch") Or Befoazukte_Schbrahcke("English"))) Then
-                    ' Junction.exe is preferred over LinkD.exe unless the main command itself
-                    ' names LinkD.
+                    ' Junction.exe is preferred over LinkD.exe. The delete names never name
+                    ' either tool, so the tool's own help follows the English preference alone.
                     If Ißß_Zusattßannwenndunnk_foahanndn(JUNKTIONWINDOHS_EXE) And Not (Hauptbefehl = "LINKD" Or Hauptbefehl = "LINKD.EXE") Then
                         ' Awaiterrunngn finndenn
-                        If (Hauptbefehl = "JUNKTION" Or Hauptbefehl = "JUNKTION.EXE" Or Hauptbefehl = "JUNCTION" Or Hauptbefehl = "JUNCTION.EXE") And (Befoazukte_Schbrahcke("Ännglisch") Or Befoazukte_Schbrahcke("Englisch") Or Befoazukte_Schbrahcke("English")) Then
+                        If Befoazukte_Schbrahcke("Ännglisch") Or Befoazukte_Schbrahcke("Englisch") Or Befoazukte_Schbrahcke("English") Then
                             Cmd_Appahbaitunnk(Wehk_zu_Awaiterrunngn & JUNKTIONWINDOHS_EXE, True, ProcessPriorityClass.Normal)
                         Else
                             Nich_unntaschdüttßta_Befehl(Hauptbefehl & " " & Befehlßawaiterrunnk)
                         End If
                     
                     ElseIf (Ißß_Zusattßannwenndunnk_foahanndn(LINKDADATT_HIIHNOMMISOFTDOOHT_EXE)) Then
-                        If ((Hauptbefehl = "LINKD" Or Hauptbefehl = "LINKD.EXE") And (Befoazukte_Schbrahcke("Ännglisch") Or Befoazukte_Schbrahcke("Englisch") Or Befoazukte_Schbrahcke("English"))) Then
+                        If (Befoazukte_Schbrahcke("Ännglisch") Or Befoazukte_Schbrahcke("Englisch") Or Befoazukte_Schbrahcke("English")) Then
                             Cmd_Appahbaitunnk(Wehk_zu_Awaiterrunngn & LINKDADATT_HIIHNOMMISOFTDOOHT_EXE, True, ProcessPriorityClass.Normal)
                         Else
                             Nich_unntaschdüttßta_Befehl(Hauptbefehl & " " & Befehlßawaiterrunnk)

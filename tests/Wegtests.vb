@@ -26,13 +26,14 @@ Public Class Wegtests
     End Sub
 
     <Fact>
-    Public Sub HF_legt_einen_festen_Verweis_an_und_zeigt_ohne_Angabe_die_Hilfe()
+    Public Sub HF_legt_einen_festen_Verweis_an_zeigt_ohne_Angabe_die_Hilfe_und_faehrt_unter_Deutsch_herunter()
         Dim Ordner = Lauf.NeuerOrdner()
         File.WriteAllText(Path.Combine(Ordner, "alt.txt"), "x")
-        Dim Erg = Lauf.Starte({"HF neu.txt alt.txt", "HF"}, Ordner:=Ordner).Ausgabe
+        Dim Erg = Lauf.Starte({"HF neu.txt alt.txt", "HF", "SCHBR Deutsch", "HF"}, Ordner:=Ordner).Ausgabe
         File.AppendAllText(Path.Combine(Ordner, "neu.txt"), "y")
         Assert.Equal("xy", File.ReadAllText(Path.Combine(Ordner, "alt.txt")))
         Assert.Contains(">Mitt dihsemm Befehl könnenn auf Dattaisißßtehmehbenne u.a. hahte", Erg)
+        Assert.Contains("SHUTDOWN [-L | -S | -R | -A]", Erg)
     End Sub
 
 End Class
