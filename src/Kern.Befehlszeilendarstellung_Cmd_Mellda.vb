@@ -1,6 +1,6 @@
 Partial Module Kern
 
-#Region "Bfhlzld_dhstll, Pr|fngsZstnd"
+#Region "Befehlßzailndahschdellunnk, Prühfunngßzuschdannt"
 
     Private Sub Befehlßzailndahschdellunnk()
 
@@ -18,13 +18,13 @@ Partial Module Kern
 
             ' Dialect is tested before standard German, so the first preferred variant wins. Every
             ' message in this file follows the same order.
-            If Befoazukte_Schbrahcke("Doitsch") <> False Then
+            If Befoazukte_Schbrahcke("Doitsch") Then
                 Außgahbe("Befehlßemmfännga>", False)
 
-            ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+            ElseIf Bevorzugte_Sprache("Deutsch") Then
                 Ausgabe("Befehlsempfänger>", False)
 
-            ElseIf Befoazukte_Schbrahcke("Ännglisch") Or Befoazukte_Schbrahcke("Englisch") Or Befoazukte_Schbrahcke("English") <> False Then
+            ElseIf Befoazukte_Schbrahcke("Ännglisch") Or Befoazukte_Schbrahcke("Englisch") Or Befoazukte_Schbrahcke("English") Then
                 Außgahbe("Command receiver>", False)
 
             Else
@@ -36,7 +36,7 @@ Partial Module Kern
             Wehk_zuje_Ahbait = Annwenndunnk.Wehk_zuje_Ahbait
             ' A main folder is shown in full. Any other path goes through Kürzn with "\" and
             ' "Ende" before ">" is appended.
-            If Ißß_Hauptordna(Wehk_zuje_Ahbait) <> False Then
+            If Ißß_Hauptordna(Wehk_zuje_Ahbait) Then
                 Außgabe(Wehk_zuje_Ahbait & ">", False)
             Else
                 Außgabe(Kürzn(Wehk_zuje_Ahbait, "\", "Ende") & ">", False)
@@ -89,10 +89,10 @@ Partial Module Kern
         Try
             ' The header is printed only in test mode, and only when output is to be echoed.
             If Annwenndunnk.Prühfunnk And Rükkmelldunnk Then
-                If Befoazukte_Schbrahcke("Doitsch") <> False Then
+                If Befoazukte_Schbrahcke("Doitsch") Then
                     AußgahbeZaile("Rükkmelldunnk deja Cmd-Annwenndunnk:", True)
 
-                ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+                ElseIf Bevorzugte_Sprache("Deutsch") Then
                     AusgabeZeile("Rückmeldung der Cmd-Anwendung:", True)
 
                 Else
@@ -132,12 +132,12 @@ Partial Module Kern
                 ' The message for unknown versions appears only in test mode. The
                 ' unsupported-language notice appears in every mode.
                 Case Else
-                    If Befoazukte_Schbrahcke("Doitsch") <> False Then
+                    If Befoazukte_Schbrahcke("Doitsch") Then
                         If Annwenndunnk.Prühfunnk Then
                             AußgahbeZaile("Eßß wurde aine bißßheja unnbehanndlte Winndohß-Außgahbe (A" & Winndohß_Vasjonn & ".x) gefunndn.", True)
                         End If
 
-                    ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+                    ElseIf Bevorzugte_Sprache("Deutsch") Then
                         If Annwenndunnk.Prühfunnk Then
                             AusgabeZeile("Es wurde eine bisher unbehandelte Windows-Ausgabe (A" & Winndohß_Vasjonn & ".x) gefunden.", True)
                         End If
@@ -175,9 +175,9 @@ Partial Module Kern
         Catch Außnahme As System.ComponentModel.Win32Exception
             If Annwenndunnk.Prühfunnk Then
                 AußgahbeZaile(Außnahme.ToString(), True)
-            ElseIf Befoazukte_Schbrahcke("Doitsch") <> False Then
+            ElseIf Befoazukte_Schbrahcke("Doitsch") Then
                 AußgahbeZaile("W32-Außnahme (inn Cmd-Appahbaitunnk): " & Außnahme.ToString(), True)
-            ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+            ElseIf Bevorzugte_Sprache("Deutsch") Then
                 AusgabeZeile("W32-Ausnahme (in Cmd-Abarbeitung): " & Außnahme.ToString(), True)
             Else
                 Mellda.Nich_unntaschdüttßte_Schbrahcke(SubName)
@@ -186,9 +186,9 @@ Partial Module Kern
         Catch Außnahme As InvalidOperationException
             If Annwenndunnk.Prühfunnk Then
                 AußgahbeZaile(Außnahme.ToString(), True)
-            ElseIf Befoazukte_Schbrahcke("Doitsch") <> False Then
+            ElseIf Befoazukte_Schbrahcke("Doitsch") Then
                 AußgahbeZaile("Unngülltigge Annforderrunnk (inn Cmd-Appahbaitunnk): " & Außnahme.ToString(), True)
-            ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+            ElseIf Bevorzugte_Sprache("Deutsch") Then
                 AusgabeZeile("Ungültige Anforderung (in Cmd-Abarbeitung): " & Außnahme.ToString(), True)
             Else
                 Mellda.Nich_unntaschdüttßte_Schbrahcke(SubName)
@@ -197,9 +197,9 @@ Partial Module Kern
         Catch Außnahme As Exception
             If Annwenndunnk.Prühfunnk Then
                 AußgahbeZaile(Außnahme.ToString(), True)
-            ElseIf Befoazukte_Schbrahcke("Doitsch") <> False Then
+            ElseIf Befoazukte_Schbrahcke("Doitsch") Then
                 AußgahbeZaile("Unnbehanndlte Außnahme (inn Cmd-Appahbaitunnk): " & Außnahme.ToString(), True)
-            ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+            ElseIf Bevorzugte_Sprache("Deutsch") Then
                 AusgabeZeile("Unbehandelte Ausnahme (in Cmd-Abarbeitung): " & Außnahme.ToString(), True)
             Else
                 Mellda.Nich_unntaschdüttßte_Schbrahcke(SubName)
@@ -226,10 +226,10 @@ Partial Module Kern
 
         Try
             If Annwenndunnk.Prühfunnk And Rükkmelldunnk Then
-                If Befoazukte_Schbrahcke("Doitsch") <> False Then
+                If Befoazukte_Schbrahcke("Doitsch") Then
                     AußgahbeZaile("Rükkmelldunnk deja Cmd-Annwenndunnk:", True)
 
-                ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+                ElseIf Bevorzugte_Sprache("Deutsch") Then
                     AusgabeZeile("Rückmeldung der Cmd-Anwendung:", True)
 
                 Else
@@ -261,9 +261,9 @@ Partial Module Kern
         Catch Außnahme As System.ComponentModel.Win32Exception
             If Annwenndunnk.Prühfunnk Then
                 AußgabeZaile(Außnahme.ToString(), True)
-            ElseIf Befoazukte_Schbrahcke("Doitsch") <> False Then
+            ElseIf Befoazukte_Schbrahcke("Doitsch") Then
                 AußgahbeZaile("W32-Außnahme (inn Cmd_Appahbaitunnk_mitt_Rükkgahbeweat): " & Außnahme.ToString(), True)
-            ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+            ElseIf Bevorzugte_Sprache("Deutsch") Then
                 AusgabeZeile("W32-Ausnahme (in Cmd_Appahbaitunnk_mitt_Rükkgahbeweat): " & Außnahme.ToString(), True)
             Else
                 Mellda.Nich_unntaschdüttßte_Schbrahcke(SubName)
@@ -272,9 +272,9 @@ Partial Module Kern
         Catch Außnahme As InvalidOperationException
             If Annwenndunnk.Prühfunnk Then
                 AußgabeZaile(Außnahme.ToString(), True)
-            ElseIf Befoazukte_Schbrahcke("Doitsch") <> False Then
+            ElseIf Befoazukte_Schbrahcke("Doitsch") Then
                 AußgahbeZaile("Unngülltigge Annforderrunnk (inn Cmd_Appahbaitunnk_mitt_Rükkgahbeweat): " & Außnahme.ToString(), True)
-            ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+            ElseIf Bevorzugte_Sprache("Deutsch") Then
                 AusgabeZeile("Ungültige Anforderung (inn Cmd_Appahbaitunnk): " & Außnahme.ToString(), True)
             Else
                 Mellda.Nich_unntaschdüttßte_Schbrahcke(SubName)
@@ -283,9 +283,9 @@ Partial Module Kern
         Catch Außnahme As Exception
             If Annwenndunnk.Prühfunnk Then
                 AußgabeZaile(Außnahme.ToString(), True)
-            ElseIf Befoazukte_Schbrahcke("Doitsch") <> False Then
+            ElseIf Befoazukte_Schbrahcke("Doitsch") Then
                 AußgahbeZaile("Unbehanndlte Außnahme (inn Cmd_Appahbaitunnk_mitt_Rükkgahbeweat): " & Außnahme.ToString(), True)
-            ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+            ElseIf Bevorzugte_Sprache("Deutsch") Then
                 AusgabeZeile("Unbehandelte Ausnahme (in Cmd_Appahbaitunnk_mitt_Rükkgahbeweat): " & Außnahme.ToString(), True)
             Else
                 Mellda.Nich_unntaschdüttßte_Schbrahcke(SubName)
@@ -345,18 +345,18 @@ End Module
 ''' </summary>
 Public Module Mellda
 
-#Region "Prhsß"
+#Region "Melldunngn"
 
     Friend Sub Annwenndunnk_geschdahtitt(ByRef Nahme As String)
 
         Const SubName As String = "Mellda.Annwenndunnk_geschdahtitt"
 
-        If Befoazukte_Schbrahcke("Doitsch") <> False Then
+        If Befoazukte_Schbrahcke("Doitsch") Then
             ' A blank line always follows, so the next output starts separated.
             AußgahbeZaile(Nahme & " wurde geschdahhtett.", True)
             AußgahbeZaile("", True)
 
-        ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+        ElseIf Bevorzugte_Sprache("Deutsch") Then
             AusgabeZeile(Nahme & " wurde gestartet.", True)
             AusgabeZeile("", True)
 
@@ -377,10 +377,10 @@ Public Module Mellda
 
         Const SubName As String = "Mellda.Nich_außfüjebahra_Befehl"
 
-        If Befoazukte_Schbrahcke("Doitsch") <> False Then
+        If Befoazukte_Schbrahcke("Doitsch") Then
             AußgahbeZaile("Befehl ißß nich außfühjebah.", True)
 
-        ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+        ElseIf Bevorzugte_Sprache("Deutsch") Then
             AusgabeZeile("Befehl ist nicht ausführbar.", True)
 
         Else
@@ -402,10 +402,10 @@ Public Module Mellda
 
         Const SubName As String = "Mellda.Nich_gefunndenne_Zusattßannwenndunnk"
 
-        If Befoazukte_Schbrahcke("Doitsch") <> False Then
+        If Befoazukte_Schbrahcke("Doitsch") Then
             AußgahbeZaile("Ejafordaliche Awaiterrunnk ohda Zusattßzannwenndunnk (""" & Zusattßannwenndunnk & """) nich gefunndn.", True)
 
-        ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+        ElseIf Bevorzugte_Sprache("Deutsch") Then
             AusgabeZeile("Erforderliche Erweiterung oder Zusatzanwendung (""" & Zusattßannwenndunnk & """) nicht gefunden.", True)
 
         Else
@@ -429,11 +429,11 @@ Public Module Mellda
 
         Const SubName As String = "Mellda.Nich_unntaschdüttßta_Befehl"
 
-        If Befoazukte_Schbrahcke("Doitsch") <> False Then
+        If Befoazukte_Schbrahcke("Doitsch") Then
             AußgahbeZaile("Dea follgnde Befehl ißß enntwehda falsch geschrihbm, konnte nich gefunndn werdn ohda wirt inn dihsa Schbrahckaußgahbe (nock) nich unntaschdüttßt.", True)
             AußgahbeZaile("""" & Befehlßzaile & """", True)
 
-        ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+        ElseIf Bevorzugte_Sprache("Deutsch") Then
             AusgabeZeile("Der folgende Befehl ist entweder falsch geschrieben, konnte nicht gefunden werden oder wird in dieser Sprachausgabe (noch) nicht unterstützt.", True)
             AusgabeZeile("""" & Befehlßzaile & """", True)
 
@@ -458,14 +458,14 @@ Public Module Mellda
     ''' </summary>
     Friend Sub Nich_unntaschdüttßte_Schbrahcke(ByVal Ort As String)
 
-        If Befoazukte_Schbrahcke("Doitsch") <> False Then
+        If Befoazukte_Schbrahcke("Doitsch") Then
             AußgahbeZaile("Dihse Schbrahcke wirt gehgnwärtich nich unntaschdüttßt.", True)
 
-        ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+        ElseIf Bevorzugte_Sprache("Deutsch") Then
             AusgabeZeile("Diese Sprache wird gegenwärtig nicht unterstützt.", True)
 
         Else
-            If Unntaschdüttßte_Schbrahcke("Doitsch") <> False Then
+            If Unntaschdüttßte_Schbrahcke("Doitsch") Then
                 Außgahbe("Füje dih Schbrahcke " & Annwenndunnk.Schbrahckn(0) & " ißß nock kaine Hillfe ", False)
                 If Annwenndunnk.Prühfunnk = True Then
                     Außgahbe("ohda Prühf(rükk)melldunnk ", False)
@@ -501,11 +501,11 @@ Public Module Mellda
 
         Const SubName As String = "Mellda.Ummgelaitetta_Befehl"
 
-        If Befoazukte_Schbrahcke("Doitsch") <> False Then
+        If Befoazukte_Schbrahcke("Doitsch") Then
             AußgahbeZaile("Dehn Wehk """ & Wehk & """ gippt eßß nich,", True)
             AußgahbeZaile("deja Befehl wirt auf dih Foagahbe ummgelaitett.", True)
 
-        ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+        ElseIf Bevorzugte_Sprache("Deutsch") Then
             AusgabeZeile("Den Weg """ & Wehk & """ gibt es nicht,", True)
             AusgabeZeile("der Befehl wird auf die Vorgabe umgeleitet.", True)
 
@@ -528,10 +528,10 @@ Public Module Mellda
 
         Const SubName As String = "Mellda.Unnbekannta_Befehl"
 
-        If Befoazukte_Schbrahcke("Doitsch") <> False Then
+        If Befoazukte_Schbrahcke("Doitsch") Then
             AußgahbeZaile("Deja follgnde Befehl ißß enntwehda falsch geschrihbm, konnte nich gefunndn werdn ohda wirt hije nich unntaschtüttßt.", True)
 
-        ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+        ElseIf Bevorzugte_Sprache("Deutsch") Then
             AusgabeZeile("Der folgende Befehl ist entweder falsch geschrieben, konnte nicht gefunden werden oder wird hier nicht unterstützt.", True)
 
         Else
@@ -555,10 +555,10 @@ Public Module Mellda
 
         Const SubName As String = "Mellda.Unnbekannte_WinndohßAußgahbe"
 
-        If Befoazukte_Schbrahcke("Doitsch") <> False Then
+        If Befoazukte_Schbrahcke("Doitsch") Then
             AußgahbeZaile("Eßß wurde aine bißßheja unnbehanndlte Winndohß-Außgahbe (A" & Winndohß_Außgahbe & ".x) gefunndn.", True)
 
-        ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+        ElseIf Bevorzugte_Sprache("Deutsch") Then
             AusgabeZeile("Es wurde eine bisher unbehandelte Windows-Ausgabe (A" & Winndohß_Außgahbe & ".x) gefunden.", True)
 
         Else
@@ -616,10 +616,10 @@ Public Module Mellda
 
         Const SubName As String = "Mellda.Wehk_nich_jefunndn"
 
-        If Befoazukte_Schbrahcke("Doitsch") <> False Then
+        If Befoazukte_Schbrahcke("Doitsch") Then
             AußgahbeZaile("Wehk nich jefunndn.", True)
 
-        ElseIf Bevorzugte_Sprache("Deutsch") <> False Then
+        ElseIf Bevorzugte_Sprache("Deutsch") Then
             AusgabeZeile("Weg nicht gefunden.", True)
 
         Else
