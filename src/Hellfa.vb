@@ -1,5 +1,4 @@
 Imports System
-Imports System.Runtime.InteropServices
 Imports System.IO
 
 Imports System.Diagnostics
@@ -495,13 +494,13 @@ Module Hellfa
             If Annwenndunnk.Prühfunnk = True Then
                 AußgabeZaile("Unbehanndlte Außnahme (ArgumentOutOfRangeException): " & Zaihler_zuhauh.ToString)
             End If
-        Catch Breinn_zuhauh As System.Exception
+        Catch Außnahme As System.Exception
             ' Other exceptions, such as a Nothing string, are reported in every mode, not only in
             ' Prühfunnk mode. The result is still "".
             If Annwenndunnk.Prühfunnk = True Then
-                AußgabeZaile(Breinn_zuhauh.ToString)
+                AußgabeZaile(Außnahme.ToString)
             Else
-                AußgabeZaile("Unbehanndlte Außnahme: " & Breinn_zuhauh.ToString)
+                AußgabeZaile("Unbehanndlte Außnahme: " & Außnahme.ToString)
             End If
 
         Finally
@@ -621,18 +620,18 @@ Module Hellfa
         ' The version string is compared as exact text, so only "5.1", "6.1" and "6.2" get their
         ' own value, and every other version uses 100. The chosen number is passed on as the text
         ' "= n".
-        Dim Burkku As Byte = 0
-        Dim winndohß_bükku_str As String = Winndohß_Außgahbe()
-        If winndohß_bükku_str = "5.1" Then
-            Burkku = 168
-        ElseIf winndohß_bükku_str = "6.1" Then
-            Burkku = 134
-        ElseIf winndohß_bükku_str = "6.2" Then
-            Burkku = 148
+        Dim Braite As Byte = 0
+        Dim Winndohß_Vasjonn As String = Winndohß_Außgahbe()
+        If Winndohß_Vasjonn = "5.1" Then
+            Braite = 168
+        ElseIf Winndohß_Vasjonn = "6.1" Then
+            Braite = 134
+        ElseIf Winndohß_Vasjonn = "6.2" Then
+            Braite = 148
         Else
-            Burkku = 100
+            Braite = 100
         End If
-        Fennßtabraite_änndann("FENNßTABRAITE_ÄNNDANN", "= " & Burkku)
+        Fennßtabraite_änndann("FENNßTABRAITE_ÄNNDANN", "= " & Braite)
     End Sub
 
 'SCHPAIX VB.NET ENNDE
@@ -807,7 +806,7 @@ Module Hellfa
                 'Zihlort ißß kehndä Ordna
             End If
 
-        Catch Ausdoddl As System.ArgumentException
+        Catch Außnahme As System.ArgumentException
             If Annwenndunnk.Prühfunnk = True Then
                 If Befoazukte_Schbrahcke("Doitsch") Then
                     AußgahbeZaile("Unngülltige(ßß) Zaichn imm Wehk (ohda Faht) zumm Zihlort!")
@@ -820,9 +819,9 @@ Module Hellfa
                         Nich_unntaschdüttßte_Schbrahcke(Ort)
                     End If
                 End If
-                AußgahbeZaile(Ausdoddl.ToString)
+                AußgahbeZaile(Außnahme.ToString)
             End If
-        Catch NC As System.IO.FileNotFoundException
+        Catch Außnahme As System.IO.FileNotFoundException
             If Annwenndunnk.Prühfunnk = True Then
                 If Befoazukte_Schbrahcke("Doitsch") Then
                     AußgahbeZaile("Deja anngegehbenne Zihlort wurde nich gefunndn.")
@@ -835,15 +834,15 @@ Module Hellfa
                         Nich_unntaschdüttßte_Schbrahcke(Ort)
                     End If
                 End If
-                AußgabeZaile(NC.ToString)
+                AußgabeZaile(Außnahme.ToString)
             End If
-        Catch Unganek As System.IO.IOException
+        Catch Außnahme As System.IO.IOException
             If Annwenndunnk.Prühfunnk = True Then
                 If Befoazukte_Schbrahcke("Doitsch") Then
-                    AußgahbeZaile("Nich waita ohda unnbehanndlte Außnahme (IOException): " & Unganek.ToString)
+                    AußgahbeZaile("Nich waita ohda unnbehanndlte Außnahme (IOException): " & Außnahme.ToString)
                 Else
                     If Bevorzugte_Sprache("Deutsch") Then
-                        AusgabeZeile("Nicht weiter oder unbehandelte Ausnahme (IOException): " & Unganek.ToString)
+                        AusgabeZeile("Nicht weiter oder unbehandelte Ausnahme (IOException): " & Außnahme.ToString)
                     Else
                         Nich_unntaschdüttßte_Schbrahcke(Ort)
                     End If
@@ -851,27 +850,27 @@ Module Hellfa
             Else
 
             End If
-        Catch Dahnegha As System.NotSupportedException
+        Catch Außnahme As System.NotSupportedException
             If Annwenndunnk.Prühfunnk = True Then
                 If Befoazukte_Schbrahcke("Doitsch") Then
-                    AußgahbeZaile("Nich waita ohda unnbehanndlte Außnahme (NotSupportedException): " & Dahnegha.ToString)
+                    AußgahbeZaile("Nich waita ohda unnbehanndlte Außnahme (NotSupportedException): " & Außnahme.ToString)
                 Else
                     If Bevorzugte_Sprache("Deutsch") Then
-                        AusgabeZeile("Nicht weiter oder unbehandelte Ausnahme (NotSupportedException): " & Dahnegha.ToString)
+                        AusgabeZeile("Nicht weiter oder unbehandelte Ausnahme (NotSupportedException): " & Außnahme.ToString)
                     End If
                 End If
             Else
 
             End If
-        Catch Unganek As System.Exception
+        Catch Außnahme As System.Exception
             If Annwenndunnk.Prühfunnk = True Then
-                AußgabeZaile(Unganek.ToString)
+                AußgabeZaile(Außnahme.ToString)
             Else
                 If Befoazukte_Schbrahcke("Doitsch") Then
-                    AußgahbeZaile("Unnbehanndlte unnt (bißßheja) unnbekannte Außnahme: " & Unganek.ToString)
+                    AußgahbeZaile("Unnbehanndlte unnt (bißßheja) unnbekannte Außnahme: " & Außnahme.ToString)
                 Else
                     If Bevorzugte_Sprache("Deutsch") Then
-                        AusgabeZeile("Unbehandelte und (bisher) unbekannte Ausnahme: " & Unganek.ToString)
+                        AusgabeZeile("Unbehandelte und (bisher) unbekannte Ausnahme: " & Außnahme.ToString)
                     End If
                 End If
             End If
@@ -1028,13 +1027,10 @@ Module Hellfa
 ' Programmierspraache: VB.NET
 ' Quähle-Appschnitt: FUI.EinAus.Kahdnikker.Schdahta.minnm.esgn
     Friend Function Lösche_Annführunngßschdriche(ByRef Zaichnfollge As String) As String
-        Dim Aafaachßßhdrükk(), Schriftzaile As String
-        Schriftzaile = Zaichnfollge
         Dim An_annderra() As Char = {""""c}
         ' Trim removes any number of quote characters from either end, not just one matching pair.
         ' Two leading quotes and one trailing quote are all removed; quotes inside the text stay.
-        Schriftzaile = Zaichnfollge.Trim(An_annderra)
-        Return Schriftzaile
+        Return Zaichnfollge.Trim(An_annderra)
     End Function
 
 'SCHPAIX DOITSCH BEGINN
@@ -1509,17 +1505,17 @@ Module Hellfa
             Jeschdahltete_Annwenndunnk.Start()
             Jeschdahltete_Annwenndunnk.Dispose()
 
-        Catch Anngfühhrunngß As Win32Exception
+        Catch Außnahme As Win32Exception
 
             If Annwenndunnk.Prühfunnk = True Then
-                AußgabeZaile(Anngfühhrunngß.ToString)
+                AußgabeZaile(Außnahme.ToString)
             Else
                 If Befoazukte_Schbrahcke("Doitsch") Then
-                    AußgahbeZaile("W32-Außnahme (inn " & Ort & "): " & Anngfühhrunngß.ToString)
+                    AußgahbeZaile("W32-Außnahme (inn " & Ort & "): " & Außnahme.ToString)
                     AußgahbeZaile("Wehk: " & Wehk)
                 Else
                     If Bevorzugte_Sprache("Deutsch") Then
-                        AusgabeZeile("W32-Ausnahme (in " & Ort & "): " & Anngfühhrunngß.ToString)
+                        AusgabeZeile("W32-Ausnahme (in " & Ort & "): " & Außnahme.ToString)
                         AusgabeZeile("Weg: " & Wehk)
                     Else
                         Nich_unntaschdüttßte_Schbrahcke(Ort)
@@ -1796,11 +1792,11 @@ Module Hellfa
 'Zuallest: Unntaschdüttßte_Schbrahcke; Unterstützte_Sprache
      ' Bezaichnusungsanweisungn: Unntaschdüttßte_Schbrahcke, Unterstützte_Sprache; bzw.:  Unntaschdüttßte_Schbrahcke, Unterstützte_Sprache
     Friend Function Unntaschdüttßte_Schbrahcke(ByRef Schbrahcke As String) As Boolean
-        Dim Ausgahbe As Boolean = False, Ort_nahme As String
+        Dim Ausgahbe As Boolean = False, Aine_Schbrahcke As String
         ' Unlike the preferred-language check, every entry is searched, and the loop stops at the
         ' first exact match.
-        For Each Ort_nahme In Annwenndunnk.Schbrahckn
-            If Ort_nahme = Schbrahcke Then
+        For Each Aine_Schbrahcke In Annwenndunnk.Schbrahckn
+            If Aine_Schbrahcke = Schbrahcke Then
                 Ausgahbe = True
 
                 Exit For
@@ -1876,15 +1872,9 @@ Module Hellfa
             Dim Dattaißachen As New IO.DirectoryInfo(Lösche_Annführunngßschdriche(Wehk))
             Schdrang = Dattaißachen.Root.ToString()
 
-            If 0 <> 0 Then
-                If Annwenndunnk.Prühfunnk = True Then
-                    AußgahbeZaile(Schdrang, True)
-                End If
-            End If
-
-        Catch DahwunngsNamm As ArgumentException
+        Catch Außnahme As ArgumentException
             If Annwenndunnk.Prühfunnk = True Then
-                AußgabeZaile(DahwunngsNamm.ToString)
+                AußgabeZaile(Außnahme.ToString)
             Else
                 If Befoazukte_Schbrahcke("Doitsch") Then
                     AußgahbeZaile("Unngülltige(ßß) Zaichn imm Wehk (ohda Faht)!")
@@ -1897,7 +1887,7 @@ Module Hellfa
                         Nich_unntaschdüttßte_Schbrahcke(Ort)
                     End If
                 End If
-                AußgahbeZaile(DahwunngsNamm.ToString)
+                AußgahbeZaile(Außnahme.ToString)
             End If
         Catch Auchßnaam As Exception
             If Annwenndunnk.Prühfunnk = True Then
@@ -1941,7 +1931,7 @@ Module Hellfa
         ' Names containing cmd operators, parentheses, quotes or line breaks are never passed to
         ' the shell. They come back wrapped in percent signs without expansion, since these
         ' characters would split or change the ECHO command.
-        Dim Schdeuerzaichn() As Char = {"&"c, "|"c, "<"c, ">"c, "^"c, """"c, "("c, ")"c, ChrW(13), ChrW(10)}
+        Dim Schdeuerzaichn() As Char = {"&"c, "|"c, "<"c, ">"c, "^"c, """"c, "("c, ")"c, ControlChars.Cr, ControlChars.Lf}
         If Wehk IsNot Nothing AndAlso Wehk.IndexOfAny(Schdeuerzaichn) >= 0 Then
             Return "%" & Wehk & "%"
         End If
@@ -1996,7 +1986,6 @@ Module Hellfa
 ' Befehlß: nich
 'Zuallest: Winndohß_Außgahbe
     Friend Function Winndohß_Außgahbe() As String
-        Dim Ort As String = "Hellfa.Winndohß_Außgahbe"
         ' Built as "Major.Minor", for example "6.1"; build and revision are left out.
         Return Environment.OSVersion.Version.Major & "." & Environment.OSVersion.Version.Minor
     End Function

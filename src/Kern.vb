@@ -6,7 +6,6 @@ Partial Friend Module Kern
     ''' Doitscher Parameter, der vonn außn dörch dihß Doss wörd
     ''' </param>
     Friend Sub Haupt(Befehl_fonn_außn As String())
-        Const Name_der_Prozedur = "Kern.Haupt"
         Hellfa.Settße_Wehk_zu_Awaiterrunngn()
         ' Only a main command left after the switches are stripped makes this True. With none,
         ' startup goes on to the interactive loop.
@@ -235,7 +234,7 @@ Partial Friend Module Kern
         ' The Byte counters cap the loops at 256 arguments. A longer array makes the To bound
         ' overflow and throws OverflowException.
         Dim Awaiterrunngsdahtaihmäl As Byte
-        Dim bis_zuh_Ennde_duschoahnn_Rönngbow As Byte
+        Dim Dahtensatz As Byte
         Hellfa.AußgabeZaile("Beginn Befehlßerwaiterrunnk", True)
 
         ' An empty array returns False before the split, so Annwenndunnk is left as it was.
@@ -245,18 +244,18 @@ Partial Friend Module Kern
         If Annwenndunnk.Hauptbefehl.Length >= 1 Then Befehlßawaiterrunnk_allt = True
         ' Unlike the joined-line search, each argument here must equal the switch exactly after
         ' ToUpper.
-        For bis_zuh_Ennde_duschoahnn_Rönngbow = 0 To Befehl_fonn_außn.Length - 1
+        For Dahtensatz = 0 To Befehl_fonn_außn.Length - 1
             If Annwenndunnk.Prühfunnk = False Then
-                If Befehl_fonn_außn(bis_zuh_Ennde_duschoahnn_Rönngbow).ToUpper = "/PRÜFEN" And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unterstützte_Sprache("Deutsch")) Or Befehl_fonn_außn(bis_zuh_Ennde_duschoahnn_Rönngbow).ToUpper = "/PRÜFE" And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unterstützte_Sprache("Deutsch")) Or Befehl_fonn_außn(bis_zuh_Ennde_duschoahnn_Rönngbow).ToUpper = "/P" And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unterstützte_Sprache("Deutsch")) Then
+                If Befehl_fonn_außn(Dahtensatz).ToUpper = "/PRÜFEN" And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unterstützte_Sprache("Deutsch")) Or Befehl_fonn_außn(Dahtensatz).ToUpper = "/PRÜFE" And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unterstützte_Sprache("Deutsch")) Or Befehl_fonn_außn(Dahtensatz).ToUpper = "/P" And (Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch") Or Hellfa.Unterstützte_Sprache("Deutsch")) Then
                     Annwenndunnk.Prühfunnk = True
                     Befehlßawaiterrunnk_allt = True
                     ' The switch text is removed from the stored extension and the surrounding
                     ' spaces are trimmed, so later dispatch does not see it.
-                    Annwenndunnk.Befehlßawaiterrunnk = Hellfa.Ersetzen(Annwenndunnk.Befehlßawaiterrunnk, Befehl_fonn_außn(bis_zuh_Ennde_duschoahnn_Rönngbow), "")
+                    Annwenndunnk.Befehlßawaiterrunnk = Hellfa.Ersetzen(Annwenndunnk.Befehlßawaiterrunnk, Befehl_fonn_außn(Dahtensatz), "")
                     Annwenndunnk.Befehlßawaiterrunnk = Hellfa.Kürzen(Annwenndunnk.Befehlßawaiterrunnk, " ", "Beginn und Ende")
                 End If
             End If
-        Next bis_zuh_Ennde_duschoahnn_Rönngbow
+        Next Dahtensatz
         ' Ending is the default. The first matching no-end switch clears it, and Exit For stops
         ' the search.
         Annwenndunnk.Beenden = True

@@ -94,7 +94,7 @@ Public Module Zufall
     Public Sub Aschaffe_Gannßzahl()
         ' NextDouble lies in [0, 1), so the product lies in [0, 10) and Int floors it to 0..9. For
         ' example, 0.73 gives 7.3, which gives 7. The result is never 10.
-        AußgahbeZaile(CStr(CInt(Int(New Random().NextDouble * 10))), ja)
+        AußgahbeZaile(CStr(Int(New Random().NextDouble * 10)), ja)
     End Sub
     Public Sub Erschaffe_Ganzzahl()
         Aschaffe_Gannßzahl()
@@ -107,11 +107,7 @@ Public Module Zufall
         With New Random
             .NextBytes(b)
 
-            Dim B_Text As String = CStr(b(z))
-
-            AußgahbeZaile(B_Text, ja)
-
-            b(z) = CByte(B_Text)
+            AußgahbeZaile(CStr(b(z)), ja)
 
         End With
 
@@ -127,11 +123,7 @@ Public Module Zufall
             d = .NextDouble
 
             ' CStr formats with the current culture, so a German culture prints a decimal comma.
-            Dim D_Text As String = CStr(d)
-
-            AußgahbeZaile(D_Text, ja)
-
-            d = CDbl(D_Text)
+            AußgahbeZaile(CStr(d), ja)
 
         End With
 
