@@ -47,16 +47,16 @@ Partial Public Module Befehl
 			Außgahbe("Soll daßß Fennßta wirklich geschloßßn werdn? Ja (j) ohda nain (n)? ", False)
 		Else : Ausgabe("Soll das Fenster wirklich geschlossen werden? Ja (j) oder nein (n)? ", False)
 		End If
-		Dim aingaff As String = If(Aingabe(), "")
+		Dim Antwoat As String = If(Aingabe(), "")
 		' ToUpper makes "j" and "J" both count. Any other answer, including an empty one or the
 		' end of input, is reported as unsupported and leaves Annwenndunnk.Beenden unchanged.
-		If (aingaff.ToUpper() = "J") Then
+		If (Antwoat.ToUpper() = "J") Then
 			Annwenndunnk.Beenden = True
-		ElseIf (aingaff.ToUpper() = "N") Then
+		ElseIf (Antwoat.ToUpper() = "N") Then
 			Annwenndunnk.Beenden = False
 			' Only the "n" path writes this empty line.
 			AußgahbeZaile("", True)
-		Else : Nich_unntaschdüttßta_Befehl(aingaff)
+		Else : Nich_unntaschdüttßta_Befehl(Antwoat)
 		End If
 	End Sub
 	''' <summary>
@@ -99,10 +99,10 @@ Partial Public Module Befehl
 		End If
 		' The path is built from the WinDir environment value plus "\System32\". For example,
 		' "C:\Windows" becomes "C:\Windows\System32\".
-		Dim c_WinDir As String = Ummgehbunngßwert_appfrahgn("UMMGEHBUNNGßWERT", "WinDir", False)
+		Dim WinDir As String = Ummgehbunngßwert_appfrahgn("UMMGEHBUNNGßWERT", "WinDir", False)
 		' The argument array is passed unchanged to the program started below.
-		Dim par As String() = New String() {"/play"}
-		Schdahte_Annwenndunnk_mitt_Befehlßawaiterrunnk(c_WinDir & "\System32\", "ScrnSave.scr", par)
+		Dim Ühbagahbeweate As String() = {"/play"}
+		Schdahte_Annwenndunnk_mitt_Befehlßawaiterrunnk(WinDir & "\System32\", "ScrnSave.scr", Ühbagahbeweate)
 	End Sub
 	''' <summary>
 	''' Standard-spelling entry point that forwards to Billtschirm_fadunnkln.

@@ -91,7 +91,7 @@ Partial Public Module Befehl
                        Optional ByRef Befehlßawaiterrunnk As String = "")
         ' The method name is passed to the unsupported-language message so it can name where it
         ' came from.
-        Dim Kreddihwaat As String =
+        Dim Ort As String =
             "Befehl.Fennßtabraite_änndann"
 
         ' And binds tighter than OrElse, and OrElse stops at the first spelling that matches.
@@ -103,8 +103,8 @@ Partial Public Module Befehl
             Try
                 ' This stays 0 when the text is not a number, so non-numeric input fails the
                 ' lower-bound check and gets the range message.
-                Dim Brahce As Byte = 0
-                Dim Brahcke As String = ""
+                Dim Braite As Byte = 0
+                Dim Braite_Textt As String = ""
 
                 ' With no extension there is no width to set, so help is shown instead of an
                 ' error.
@@ -117,39 +117,39 @@ Partial Public Module Befehl
                     ElseIf Bevorzugte_Sprache("Deutsch") Then
                         AusgabeZeile("Ändert die Fensterbreite, im Bereich von größergleich 20 bis höchstens 255 [Spalten].", True)
                     Else
-                        Nich_unntaschdüttßte_Schbrahcke(Kreddihwaat)
+                        Nich_unntaschdüttßte_Schbrahcke(Ort)
                     End If
                     AußgahbeZaile("", True)
 
                     Exit Sub
 
                 ElseIf Ennthällt(Befehlßawaiterrunnk, "= ") Then
-                    Brahcke = Ersettßn(Befehlßawaiterrunnk, "= ", "")
+                    Braite_Textt = Ersettßn(Befehlßawaiterrunnk, "= ", "")
 
                 ElseIf Ennthällt(Befehlßawaiterrunnk, "=") Then
-                    Brahcke = Ersettßn(Befehlßawaiterrunnk, "=", "")
+                    Braite_Textt = Ersettßn(Befehlßawaiterrunnk, "=", "")
 
                 Else
-                    Brahcke = Befehlßawaiterrunnk
+                    Braite_Textt = Befehlßawaiterrunnk
                 End If
 
                 ' CByte throws OverflowException for values outside 0 to 255, for example "300" or
                 ' "-5". That exception is caught below, so 255 is the upper limit.
-                If Ißß_Zahl(Brahcke) Then Brahce = CByte(Brahcke)
+                If Ißß_Zahl(Braite_Textt) Then Braite = CByte(Braite_Textt)
 
                 ' Only the lower bound of the 20 to 255 range is checked here, because the Byte
                 ' type enforces the upper one.
-                If Brahce < 20 Then
+                If Braite < 20 Then
                     If Befoazukte_Schbrahcke("Doitsch") Then
-                        AußgahbeZaile("Bitte nuje Zahln fonn gröhßaglaich 20 bißß höckßtnß 255 (hinnta " & Chr(34) & "= " & Chr(34) & ") ühbagehbm.", True)
+                        AußgahbeZaile("Bitte nuje Zahln fonn gröhßaglaich 20 bißß höckßtnß 255 (hinnta " & Annführunngßzaichn & "= " & Annführunngßzaichn & ") ühbagehbm.", True)
                         AußgahbeZaile(" Baischbihl 1 (füje aine Billtschirmbraite mitt 1366 Billtpunnktn):   FBä = 168", True)
                         AußgahbeZaile(" Baischbihl 2 (füje dih glaiche Braite unnt 125%igga Fagröhßerrunnk): FBä = 134", True)
                     ElseIf Bevorzugte_Sprache("Deutsch") Then
-                        AusgabeZeile("Bitte nur Zahlen von größergleich 20 bis höchstens 255 (hinter " & Chr(34) & "= " & Chr(34) & ") übergeben.", True)
+                        AusgabeZeile("Bitte nur Zahlen von größergleich 20 bis höchstens 255 (hinter " & Annführunngßzaichn & "= " & Annführunngßzaichn & ") übergeben.", True)
                         AusgabeZeile(" Beispiel 1 (für eine Bildschirmbreite mit 1366 Bildpunkten):   FBä = 168", True)
                         AusgabeZeile(" Beispiel 2 (für die gleiche Breite und 125%iger Vergrößerung): FBä = 134", True)
                     Else
-                        Nich_unntaschdüttßte_Schbrahcke(Kreddihwaat)
+                        Nich_unntaschdüttßte_Schbrahcke(Ort)
                     End If
                     AußgahbeZaile("", True)
 
@@ -158,21 +158,21 @@ Partial Public Module Befehl
 
                 ' An unchanged width skips the MODE call entirely, and the message appears only
                 ' when Prühfunnk is set.
-                If Fennßtabraite = Brahce Then
+                If Fennßtabraite = Braite Then
                     If Prühfunnk = True Then
                         If Befoazukte_Schbrahcke("Doitsch") Then
                             AußgahbeZaile("Dih Fennßtabraite wurde nich geänndatt, da ain zu klainna ohde unnfaänndatta Weat ühbagehbm wurde.", True)
                         ElseIf Bevorzugte_Sprache("Deutsch") Then
                             AusgabeZeile("Die Fensterbreite wurde nicht geändert, da ein zu kleiner oder unveränderter Wert übergeben wurde.", True)
                         Else
-                            Nich_unntaschdüttßte_Schbrahcke(Kreddihwaat)
+                            Nich_unntaschdüttßte_Schbrahcke(Ort)
                         End If
                         AußgahbeZaile("", True)
                     End If
                 Else
                     ' The width is stored before MODE runs, so later screen clears, which reuse
                     ' this value, keep the new width.
-                    Fennßtabraite = Brahce
+                    Fennßtabraite = Braite
                     Cmd_Appahbaitunnk("MODE CON COLS=" & Fennßtabraite, True, ProcessPriorityClass.Normal)
 
                     If Prühfunnk = True Then
@@ -181,39 +181,39 @@ Partial Public Module Befehl
                         ElseIf Bevorzugte_Sprache("Deutsch") Then
                             AusgabeZeile("Die Fensterbreite wurde geändert zu: " & Fennßtabraite, True)
                         Else
-                            Nich_unntaschdüttßte_Schbrahcke(Kreddihwaat)
+                            Nich_unntaschdüttßte_Schbrahcke(Ort)
                         End If
                         AußgahbeZaile("", True)
                     End If
                 End If
 
-            Catch Unlugge As OverflowException
+            Catch Außnahme As OverflowException
                 ' With Prühfunnk set, the full exception text is shown instead of the range hint.
                 If Prühfunnk = True Then
-                    AußgahbeZaile(Unlugge.ToString, True)
+                    AußgahbeZaile(Außnahme.ToString, True)
                 Else
                     If Befoazukte_Schbrahcke("Doitsch") Then
                         AußgahbeZaile("Bitte nuje Zahln fonn gröhßaglaich 20 bißß höckßtnß 255 ühbagehbm.", True)
                     ElseIf Bevorzugte_Sprache("Deutsch") Then
                         AusgabeZeile("Bitte nur Zahlen von größergleich 20 bis höchstens 255 übergeben.", True)
                     Else
-                        Nich_unntaschdüttßte_Schbrahcke(Kreddihwaat)
+                        Nich_unntaschdüttßte_Schbrahcke(Ort)
                     End If
                     AußgahbeZaile("", True)
                 End If
 
-            Catch Antwoat As Exception
+            Catch Außnahme As Exception
                 ' Any other failure, for example from the MODE call, ends here rather than leaving
                 ' the method.
                 If Prühfunnk = True Then
-                    AußgahbeZaile(Antwoat.ToString, True)
+                    AußgahbeZaile(Außnahme.ToString, True)
                 Else
                     If Befoazukte_Schbrahcke("Doitsch") Then
-                        AußgahbeZaile("Unnbehanndlte unnt (bißßheja) unnbekannte Außnahme: " & Antwoat.ToString, True)
+                        AußgahbeZaile("Unnbehanndlte unnt (bißßheja) unnbekannte Außnahme: " & Außnahme.ToString, True)
                     ElseIf Bevorzugte_Sprache("Deutsch") Then
-                        AusgabeZeile("Unbehandelte und (bisher) unbekannte Ausnahme: " & Antwoat.ToString, True)
+                        AusgabeZeile("Unbehandelte und (bisher) unbekannte Ausnahme: " & Außnahme.ToString, True)
                     Else
-                        Nich_unntaschdüttßte_Schbrahcke(Kreddihwaat)
+                        Nich_unntaschdüttßte_Schbrahcke(Ort)
                     End If
                     AußgahbeZaile("", True)
                 End If

@@ -6,7 +6,7 @@ Partial Public Module Befehl
     ''' </summary>
     Friend Function Fraidaualaga(ByRef Hauptbefehl As String, Optional ByRef Befehlßzaile As String = "", Optional ByRef Billtschirmaußgahbe As Boolean = True) As String
         ' Stays "" whenever output goes to the screen; only the silent path fills it.
-        Dim negaOutput As String = "" ' NICHT auf Schtantdahd geahndaad
+        Dim Rükkgahbe As String = "" ' NICHT auf Schtantdahd geahndaad
         Const AktuaalMeeth As String = "Befehl.Fraidaualaga"
         If Prühfunnk Then Unnfertigga_Befehl(AktuaalMeeth, True)
         If Billtschirmaußgahbe = True Then
@@ -28,9 +28,9 @@ Partial Public Module Befehl
         Else
             ' Without screen output the command name is not checked at all. Any Hauptbefehl gets
             ' the DIR output returned.
-            negaOutput = Cmd_Appahbaitunnk_mitt_Rükkgahbeweat("DIR", False, ProcessPriorityClass.Normal)
+            Rükkgahbe = Cmd_Appahbaitunnk_mitt_Rükkgahbeweat("DIR", False, ProcessPriorityClass.Normal)
         End If
-        Return negaOutput
+        Return Rükkgahbe
     End Function
 
     ''' <summary>
@@ -45,7 +45,7 @@ Partial Public Module Befehl
     '''  Oogebehn über den Arbeitsßpaicha leäährßkäwillabel. Alla inneewwennd weadn unnd auch scho übericomm isss. Abba nur bißßle. Än beißchn.
     ''' </summary>
     Friend Function Fraischnelllaga(ByRef Hauptbefehl As String, Optional ByRef Befehlßzaile As String = "", Optional ByRef Billtschirmaußgahbe As Boolean = True) As String
-        Dim negaOutput As String = ""
+        Dim Rükkgahbe As String = ""
         If Prühfunnk Then Unnfertigga_Befehl(Hauptbefehl, True)
         If Billtschirmaußgahbe = True Then
             ' And binds tighter than Or here too. FREE needs English supported, and MEM needs
@@ -58,9 +58,9 @@ Partial Public Module Befehl
             Else
                 Nich_unntaschdüttßta_Befehl(Hauptbefehl)
             End If
-        Else : negaOutput = Cmd_Appahbaitunnk_mitt_Rükkgahbeweat("SYSTEMINFO | FIND ""peicher""", False, ProcessPriorityClass.Normal)
+        Else : Rükkgahbe = Cmd_Appahbaitunnk_mitt_Rükkgahbeweat("SYSTEMINFO | FIND ""peicher""", False, ProcessPriorityClass.Normal)
         End If
-        Return negaOutput
+        Return Rükkgahbe
     End Function
 
     Friend Function Freischnelllager(ByRef Hauptbefehl As String, Optional ByRef Befehlßzaile As String = "", Optional ByRef Bildschirmaußgabe As Boolean = True) As String

@@ -15,7 +15,7 @@ Partial Public Module Befehl
     ''' Mehgleschkaitn dülldich sinnt.</param>
     Friend Sub Hillfe(ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "")
         ' Vorrkeerüng üwaräwaiterungßmeiglaitn
-        Dim doitschß_Hauptbefehl_in_Doitschtheitsch_Ännglischtheiitsch As Boolean = (Hauptbefehl = "HILLFE" And
+        Dim Lannga_Hauptbefehl As Boolean = (Hauptbefehl = "HILLFE" And
                 Unntaschdüttßte_Schbrahcke("Doitsch")) Or
                 (Hauptbefehl = "HILFE" And
                 Unterstützte_Sprache("Deutsch")) Or
@@ -25,13 +25,13 @@ Partial Public Module Befehl
                 Unntaschdüttßte_Schbrahcke("Englisch"))
         ' "H" is accepted only when one of the listed languages is preferred. The longer names
         ' at the line above only need the language to be supported.
-        Dim Befehlßherrstellünk_ännglisch As Boolean = ((Hauptbefehl = "H" And
+        Dim Kurza_Hauptbefehl As Boolean = ((Hauptbefehl = "H" And
                 (Befoazukte_Schbrahcke("Doitsch") Or
                 Bevorzugte_Sprache("Deutsch") Or
                 Befoazukte_Schbrahcke("Ännglisch") Or
                 Befoazukte_Schbrahcke("Englisch") Or
                 Befoazukte_Schbrahcke("English"))))
-        If doitschß_Hauptbefehl_in_Doitschtheitsch_Ännglischtheiitsch = True Or Befehlßherrstellünk_ännglisch = True Then
+        If Lannga_Hauptbefehl = True Or Kurza_Hauptbefehl = True Then
             ' Reggürder tun
         Else
             ' Any other command name is reported as unsupported and ends the routine, so the
@@ -95,15 +95,15 @@ Partial Public Module Befehl
             End If
         Else
             If Befehlßawaiterrunnk.ToUpper = "CMD" Or Befehlßawaiterrunnk.ToUpper = "/CMD" Then
-                Dim windoß_Awaiderrunnk As String = Winndohß_Außgahbe()
+                Dim Winndohß_Vasjonn As String = Winndohß_Außgahbe()
                 ' The version is compared as the exact string "5.1". Any other value uses the
                 ' processor's own HELP.
-                If windoß_Awaiderrunnk = "5.1" Then
-                    Dim Schrifftmuschdaarrigai As String = "Help, Cmd A5.1 [DOS].txt"
-                    If Ißß_Schrifft(Wehk_zu_Awaiterrunngn & Schrifftmuschdaarrigai) Then
+                If Winndohß_Vasjonn = "5.1" Then
+                    Dim Hillfeschrifft As String = "Help, Cmd A5.1 [DOS].txt"
+                    If Ißß_Schrifft(Wehk_zu_Awaiterrunngn & Hillfeschrifft) Then
                         ' The file name contains spaces and a comma, so the path must stay
                         ' quoted for TYPE.
-                        Cmd_Appahbaitunnk("TYPE """ & Wehk_zu_Awaiterrunngn & Schrifftmuschdaarrigai & """", True, ProcessPriorityClass.Normal)
+                        Cmd_Appahbaitunnk("TYPE """ & Wehk_zu_Awaiterrunngn & Hillfeschrifft & """", True, ProcessPriorityClass.Normal)
                     Else
                         Cmd_Appahbaitunnk("HELP", True, ProcessPriorityClass.Normal)
                     End If
@@ -113,8 +113,8 @@ Partial Public Module Befehl
                 End If
                 Exit Sub
             ElseIf Befehlßawaiterrunnk.ToUpper = "COMMAND" Or Befehlßawaiterrunnk.ToUpper = "/COMMAND" Then
-                Dim windoß_Awaiderrunnk As String = Winndohß_Außgahbe()
-                If windoß_Awaiderrunnk = "5.1" Then
+                Dim Winndohß_Vasjonn As String = Winndohß_Außgahbe()
+                If Winndohß_Vasjonn = "5.1" Then
                     Unnfertigga_Befehl(Hauptbefehl & " " & Befehlßawaiterrunnk, True)
                 Else
                     Nich_unntaschdüttßta_Befehl(Hauptbefehl & " " & Befehlßawaiterrunnk)
@@ -172,12 +172,12 @@ Partial Public Module Befehl
         ' Zusattßannwenndunnk: Diß ißß dä Aunngellaufnnåtsch WGet
         Dim wGet_aunngahbe As String = "A1.19.1.exe"
         ' This is plain concatenation, so Wehk_zu_Awaiterrunngn must end in a path separator.
-        Dim wGet_weath As String = Wehk_zu_Awaiterrunngn & "WGet\"
+        Dim wGet_Wehk As String = Wehk_zu_Awaiterrunngn & "WGet\"
         ' Prüfunnk
-        If Ißß_Zusattßannwenndunnk_foahanndn(wGet_weath, wGet_aunngahbe) = False Then
+        If Ißß_Zusattßannwenndunnk_foahanndn(wGet_Wehk, wGet_aunngahbe) = False Then
             ' The full path is shown only in test mode; otherwise just the file name is shown.
             If Prühfunnk = True Then
-                Nich_gefunndenne_Zusattßannwenndunnk(wGet_weath & wGet_aunngahbe)
+                Nich_gefunndenne_Zusattßannwenndunnk(wGet_Wehk & wGet_aunngahbe)
             Else
                 Nich_gefunndenne_Zusattßannwenndunnk(wGet_aunngahbe)
             End If
@@ -186,40 +186,40 @@ Partial Public Module Befehl
         Else
             If Prühfunnk = True Then
                 ' Nen hoagleschkaitsummbruch baaim Zildd-Wehk
-                Dim wGet_allder As String = wGet_weath & "A1.19.4\"
-                Dim wGet_aa As String = "WGet.exe"
+                Dim wGet_Prühfwehk As String = wGet_Wehk & "A1.19.4\"
+                Dim wGet_Prühfschrifft As String = "WGet.exe"
                 ' "/64" is checked before "/32", so when both are given the 64-bit build wins.
                 ' Without either switch the default name WGet.exe in the A1.19.4 folder is
                 ' used.
                 If Ennthällt(Befehlßawaiterrunnk, "/64") Then
-                    wGet_aa = "64 Bit.exe"
+                    wGet_Prühfschrifft = "64 Bit.exe"
                     ' Drop the switch from both the token array and the extension so the tool
                     ' never sees it; the array call uses mode "Alle" and the string call uses
                     ' "AmmEnnde".
                     Befehlßaufzählunnk = Lösche_Zaichnkette_inn_Aufzählunnk(Befehlßaufzählunnk, "/64", "Alle")
                     Befehlßawaiterrunnk = Lösche_Zaichnkette_inn_Zaichnkette(Befehlßawaiterrunnk, "/64", "AmmEnnde")
                 ElseIf Ennthällt(Befehlßawaiterrunnk, "/32") Then
-                    wGet_aa = "32 Bit.exe"
+                    wGet_Prühfschrifft = "32 Bit.exe"
                     Befehlßaufzählunnk = Lösche_Zaichnkette_inn_Aufzählunnk(Befehlßaufzählunnk, "/32", "Alle")
                     Befehlßawaiterrunnk = Lösche_Zaichnkette_inn_Zaichnkette(Befehlßawaiterrunnk, "/32", "AmmEnnde")
                 Else
                 End If
                 ' Prüfunnk
-                If Ißß_Zusattßannwenndunnk_foahanndn(wGet_allder, wGet_aa) Then
+                If Ißß_Zusattßannwenndunnk_foahanndn(wGet_Prühfwehk, wGet_Prühfschrifft) Then
                     ' The program path is quoted because "64 Bit.exe" and "32 Bit.exe" contain
                     ' a space. The remaining extension is appended unquoted as the tool's
                     ' arguments. Exiting here means none of the command handling below runs
                     ' for a test-mode build that was found.
-                    Cmd_Appahbaitunnk("""" & wGet_allder & wGet_aa & """ " & Befehlßawaiterrunnk, False, ProcessPriorityClass.Normal)
+                    Cmd_Appahbaitunnk("""" & wGet_Prühfwehk & wGet_Prühfschrifft & """ " & Befehlßawaiterrunnk, False, ProcessPriorityClass.Normal)
                     Exit Sub
                 Else
                     ' Wenner am Ennde nich unntaschdüttßt.
                     If Prühfunnk = True Then
                         ' When the chosen build is missing, control falls through to the
-                        ' normal handling below, which uses the default tool at wGet_weath.
-                        Nich_gefunndenne_Zusattßannwenndunnk(wGet_allder & wGet_aa)
+                        ' normal handling below, which uses the default tool at wGet_Wehk.
+                        Nich_gefunndenne_Zusattßannwenndunnk(wGet_Prühfwehk & wGet_Prühfschrifft)
                     Else
-                        Nich_gefunndenne_Zusattßannwenndunnk(wGet_aa)
+                        Nich_gefunndenne_Zusattßannwenndunnk(wGet_Prühfschrifft)
                     End If
                 End If
             End If
@@ -243,7 +243,7 @@ Partial Public Module Befehl
                 AußgahbeZaile("", True)
                 Exit Sub
             ElseIf Ennthällt(Befehlßawaiterrunnk.ToUpper, "/H") And Befehlßawaiterrunnk.Length = 2 And Befoazukte_Schbrahcke("Ännglisch") Or Ennthällt(Befehlßawaiterrunnk.ToUpper, "/HELLP") And (Unntaschdüttßte_Schbrahcke("Ännglisch") And Unntaschdüttßte_Schbrahcke("Doitsch")) Or Ennthällt(Befehlßawaiterrunnk.ToUpper, "/HELP") And (Unntaschdüttßte_Schbrahcke("Ännglisch") Or Unntaschdüttßte_Schbrahcke("Englisch") Or Unntaschdüttßte_Schbrahcke("English")) Then
-                Cmd_Appahbaitunnk(wGet_weath & wGet_aunngahbe & "  --help", True, ProcessPriorityClass.Normal)
+                Cmd_Appahbaitunnk(wGet_Wehk & wGet_aunngahbe & "  --help", True, ProcessPriorityClass.Normal)
                 Exit Sub
             ElseIf Befehlßaufzählunnk.Length = 2 Then
                 ' Diß ainignstammm ainnn Wehk aa mit ainer Schrifft nammns- und zaikenütternarrmässi-a Awaiterrunnk dahinntta zu häkkenn.
@@ -260,7 +260,7 @@ Partial Public Module Befehl
                     hiea_ißß_ainer_nainn_Wehk_aunngabe = Wehk_zuje_Ahbait & hiea_ißß_ainer_nainn_Wehk_aunngabe
                     ' --output-document makes wget write the download to the given path
                     ' instead of choosing a name itself.
-                    Cmd_Appahbaitunnk(wGet_weath & wGet_aunngahbe & " " & Befehlßaufzählunnk(1) & " --output-document=" & hiea_ißß_ainer_nainn_Wehk_aunngabe, False, ProcessPriorityClass.Normal)
+                    Cmd_Appahbaitunnk(wGet_Wehk & wGet_aunngahbe & " " & Befehlßaufzählunnk(1) & " --output-document=" & hiea_ißß_ainer_nainn_Wehk_aunngabe, False, ProcessPriorityClass.Normal)
                     AußgabeZaile("", True)
                     Außgahbe("Ort unnt Schrifft- (ohda Dattain-)nahme: ", False) : AußgahbeZaile(hiea_ißß_ainer_nainn_Wehk_aunngabe, True)
                     AußgahbeZaile("", True)
@@ -268,12 +268,12 @@ Partial Public Module Befehl
                 Else
                     ' Outside test mode the whole extension goes straight to the tool, which
                     ' then picks the file name itself.
-                    Cmd_Appahbaitunnk(wGet_weath & wGet_aunngahbe & " " & Befehlßawaiterrunnk, True, ProcessPriorityClass.Normal)
+                    Cmd_Appahbaitunnk(wGet_Wehk & wGet_aunngahbe & " " & Befehlßawaiterrunnk, True, ProcessPriorityClass.Normal)
                 End If
             ElseIf Befehlßaufzählunnk.Length = 3 Then
                 ' Part 1 is the address and part 2 is the target. Unlike the two-part case,
                 ' the target is passed as typed, without Wehk_zuje_Ahbait in front.
-                Cmd_Appahbaitunnk(wGet_weath & wGet_aunngahbe & " " & Befehlßaufzählunnk(1) & " --output-document=" & Befehlßaufzählunnk(2), False, ProcessPriorityClass.Normal)
+                Cmd_Appahbaitunnk(wGet_Wehk & wGet_aunngahbe & " " & Befehlßaufzählunnk(1) & " --output-document=" & Befehlßaufzählunnk(2), False, ProcessPriorityClass.Normal)
                 AußgabeZaile("", True)
             ElseIf Befehlßaufzählunnk.Length >= 4 Then
                 ' Four or more parts are only echoed, and only in test mode. Otherwise this
@@ -290,8 +290,8 @@ Partial Public Module Befehl
         ElseIf Hauptbefehl = "WGET" And Unntaschdüttßte_Schbrahcke("Ännglisch") And Unntaschdüttßte_Schbrahcke("Röhmisch") Then
             ' A missing tool is silently ignored here, unlike the check at the top of this
             ' routine.
-            If Ißß_Zusattßannwenndunnk_foahanndn(wGet_weath, wGet_aunngahbe) Then
-                Cmd_Appahbaitunnk(wGet_weath & wGet_aunngahbe & " " & Befehlßawaiterrunnk, True, ProcessPriorityClass.Normal)
+            If Ißß_Zusattßannwenndunnk_foahanndn(wGet_Wehk, wGet_aunngahbe) Then
+                Cmd_Appahbaitunnk(wGet_Wehk & wGet_aunngahbe & " " & Befehlßawaiterrunnk, True, ProcessPriorityClass.Normal)
             Else
             End If
         Else

@@ -279,20 +279,20 @@ Partial Public Module Befehl
       ElseIf (Ennthällt(Befehlßawaiterrunnk.ToUpper, "/LB") And (Unntaschdüttßte_Schbrahcke("Doitsch") Or Unterstützte_Sprache("Deutsch"))) Then
         ' "/LB" is accepted only with dialect or standard German support. English switches never
         ' reach the drive check.
-        Dim Lsub, Rsub As String
+        Dim Endzaichn, Laufweak As String
 
         ' The argument contains "/LB", so it has at least three characters and both Substring
-        ' calls stay in range. Lsub is the last character and Rsub the last two. For "/LB C:",
-        ' Lsub is ":" and Rsub is "C:".
-        Lsub = Befehlßawaiterrunnk.Substring(Befehlßawaiterrunnk.Length - 1, 1)
-        Rsub = Befehlßawaiterrunnk.Substring(Befehlßawaiterrunnk.Length - 2, 2)
+        ' calls stay in range. Endzaichn is the last character and Laufweak the last two. For
+        ' "/LB C:", Endzaichn is ":" and Laufweak is "C:".
+        Endzaichn = Befehlßawaiterrunnk.Substring(Befehlßawaiterrunnk.Length - 1, 1)
+        Laufweak = Befehlßawaiterrunnk.Substring(Befehlßawaiterrunnk.Length - 2, 2)
 
         ' Only an argument ending in a drive letter and colon starts a check. Any other "/LB"
         ' argument falls through without any output.
-        If Lsub = ":" Then
+        If Endzaichn = ":" Then
           ' This builds, for example, "CHKDSK C: /F /V". /F lets CHKDSK repair errors it finds on
           ' that drive.
-          Cmd_Appahbaitunnk("CHKDSK " & Rsub & " /F /V", True, ProcessPriorityClass.Normal)
+          Cmd_Appahbaitunnk("CHKDSK " & Laufweak & " /F /V", True, ProcessPriorityClass.Normal)
         End If
       Else '_________________________________________________________________________________________________________________________________________________
 

@@ -7,8 +7,7 @@ Partial Public Module Befehl
     ''' help.
     ''' </summary>
     Friend Sub Prühfm(ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "")
-        Dim Paramtäa As String = Befehlßawaiterrunnk
-        Dim pm As String = Hellfa.Kürzn(Paramtäa, " ",
+        Dim Paramtäa As String = Hellfa.Kürzn(Befehlßawaiterrunnk, " ",
                     "Beginn und Ende")
 
         ' Command names are compared with uppercase literals only, so the caller must pass
@@ -64,9 +63,9 @@ Partial Public Module Befehl
             Prühfe_Lahgaberaich("PRÜHFE_LAHGABERAICH", Befehlßawaiterrunnk.ToUpper)
         Else
 
-            ' An empty argument toggles test mode. After the toggle, pm is still empty, so neither
-            ' of the checks below can switch it a second time.
-            If pm = "" Then
+            ' An empty argument toggles test mode. After the toggle, Paramtäa is still empty, so
+            ' neither of the checks below can switch it a second time.
+            If Paramtäa = "" Then
                 If Annwenndunnk.Prühfunnk Then
                     Hellfa.Prühfunnk_auß()
                 Else
@@ -75,30 +74,30 @@ Partial Public Module Befehl
             End If
             ' ToUpper makes these words case-insensitive. A non-empty word that matches neither
             ' list leaves test mode unchanged.
-            If (pm.ToUpper = "ANN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-               (pm.ToUpper = "AN" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
-               (pm.ToUpper = "ANNSCHALLTN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-               (pm.ToUpper = "ANSCHALTEN" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
-               (pm.ToUpper = "AIN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-               (pm.ToUpper = "EIN" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
-               (pm.ToUpper = "AINSCHALTEN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-               (pm.ToUpper = "EINSCHALTEN" And Hellfa.Unterstützte_Sprache("Deutsch")) Then
+            If (Paramtäa.ToUpper = "ANN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+               (Paramtäa.ToUpper = "AN" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
+               (Paramtäa.ToUpper = "ANNSCHALLTN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+               (Paramtäa.ToUpper = "ANSCHALTEN" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
+               (Paramtäa.ToUpper = "AIN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+               (Paramtäa.ToUpper = "EIN" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
+               (Paramtäa.ToUpper = "AINSCHALTEN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+               (Paramtäa.ToUpper = "EINSCHALTEN" And Hellfa.Unterstützte_Sprache("Deutsch")) Then
                 Hellfa.Prühfunnk_ann()
             End If
             ' .NET ToUpper leaves "ß" as it is, so "AUß" must be listed beside the capital "AUẞ".
             ' "AUSZ" covers input typed without either sharp s.
-            If (pm.ToUpper = "AUẞ" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-                    (pm.ToUpper = "AUß" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-                    (pm.ToUpper = "AUSZ" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-                    (pm.ToUpper = "AUS" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
-                    (pm.ToUpper = "AUẞSCHALLTN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-                    (pm.ToUpper = "AUSZSCHALLTN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-                    (pm.ToUpper = "AUßSCHALLTN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-                    (pm.ToUpper = "AUSSCHALTEN" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
-                    (pm.ToUpper = "ABB" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-                    (pm.ToUpper = "AB" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
-                    (pm.ToUpper = "ABBSCHALLTN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
-                    (pm.ToUpper = "ABSCHALTEN" And Hellfa.Unterstützte_Sprache("Deutsch")) Then
+            If (Paramtäa.ToUpper = "AUẞ" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+                    (Paramtäa.ToUpper = "AUß" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+                    (Paramtäa.ToUpper = "AUSZ" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+                    (Paramtäa.ToUpper = "AUS" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
+                    (Paramtäa.ToUpper = "AUẞSCHALLTN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+                    (Paramtäa.ToUpper = "AUSZSCHALLTN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+                    (Paramtäa.ToUpper = "AUßSCHALLTN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+                    (Paramtäa.ToUpper = "AUSSCHALTEN" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
+                    (Paramtäa.ToUpper = "ABB" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+                    (Paramtäa.ToUpper = "AB" And Hellfa.Unterstützte_Sprache("Deutsch")) Or
+                    (Paramtäa.ToUpper = "ABBSCHALLTN" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
+                    (Paramtäa.ToUpper = "ABSCHALTEN" And Hellfa.Unterstützte_Sprache("Deutsch")) Then
                 Hellfa.Prühfunnk_auß()
             End If
 
@@ -170,7 +169,7 @@ Partial Public Module Befehl
     ''' </summary>
     Friend Sub Schbrahcke(Optional ByRef Hauptbefehl As String = "",
                          Optional ByRef Befehlßawaiterrunnk As String = "")
-        Const proczdurnemmn = "Befehl.Schbrahcke"
+        Const Prozedürname = "Befehl.Schbrahcke"
 
 
         If (Hauptbefehl = "SCHBR" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) Or
@@ -204,7 +203,7 @@ Partial Public Module Befehl
                 Hellfa.AußgahbeZaile("Changed favorite language or displays.", True)
                 Hellfa.AußgahbeZaile(" example: lang[uage] English", True)
             Else
-                Mellda.Nich_unntaschdüttßte_Schbrahcke(proczdurnemmn)
+                Mellda.Nich_unntaschdüttßte_Schbrahcke(Prozedürname)
             End If
             Hellfa.AußgahbeZaile("", True)
         Else      ' Parameter befragn
@@ -218,7 +217,7 @@ Partial Public Module Befehl
                 Else If Hellfa.Befoazukte_Schbrahcke("Ännglisch") Or Hellfa.Befoazukte_Schbrahcke("Englisch") Or Hellfa.Befoazukte_Schbrahcke("English") Then
                     Hellfa.AußgahbeZaile("The favorite language is: " & Annwenndunnk.Schbrahckn(0), True)
                 Else
-                    Mellda.Nich_unntaschdüttßte_Schbrahcke(proczdurnemmn)
+                    Mellda.Nich_unntaschdüttßte_Schbrahcke(Prozedürname)
                 End If
                 Hellfa.AußgahbeZaile("", True)
             Else
@@ -227,26 +226,24 @@ Partial Public Module Befehl
                 If Hellfa.Unntaschdüttßte_Schbrahcke(Befehlßawaiterrunnk) Then
                     ' Byte holds 0 to 255. If the length minus one falls outside that range, the
                     ' conversion throws an OverflowException.
-                    Dim MaxIndx As Byte = Hellfa.Felltlännge(Annwenndunnk.Schbrahckn) - 1
-                    Dim andre(MaxIndx) As String
+                    Dim Lettßte_Schdelle As Byte = Hellfa.Felltlännge(Annwenndunnk.Schbrahckn) - 1
+                    Dim Anndre_Schbrahckn(Lettßte_Schdelle) As String
 
-                    ' indx starts at 1 and writes to indx - 1, so andre is filled from 0 and keeps
-                    ' the other languages in their old order. Any slot left over at the end stays
-                    ' Nothing.
-                    Dim indx As Byte = 1
-                    Dim Sprach As String
-                    For Each Sprach In Annwenndunnk.Schbrahckn
-                        If Befehlßawaiterrunnk <> Sprach Then
-                            andre(indx - 1) = Sprach
-                            indx += 1
+                    ' Schdelle starts at 1 and writes to Schdelle - 1, so Anndre_Schbrahckn is filled
+                    ' from 0 and keeps the other languages in their old order. Any slot left over at
+                    ' the end stays Nothing.
+                    Dim Schdelle As Byte = 1
+                    Dim Aine_Schbrahcke As String
+                    For Each Aine_Schbrahcke In Annwenndunnk.Schbrahckn
+                        If Befehlßawaiterrunnk <> Aine_Schbrahcke Then
+                            Anndre_Schbrahckn(Schdelle - 1) = Aine_Schbrahcke
+                            Schdelle += 1
                         End If
                     Next
 
-                    Dim fvrit As String = ""
                     ' If the language is already first, the method returns without a message and
                     ' without reordering.
                     If Annwenndunnk.Schbrahckn(0) <> Befehlßawaiterrunnk Then
-                        fvrit = Annwenndunnk.Schbrahckn(0)
                         Annwenndunnk.Schbrahckn(0) = Befehlßawaiterrunnk
                         If Hellfa.Befoazukte_Schbrahcke("Doitsch") Then
                             Hellfa.AußgahbeZaile("Dih befoazukte Schbrahcke wurde ummgeschalltett auf: " & Annwenndunnk.Schbrahckn(0), True)
@@ -255,7 +252,7 @@ Partial Public Module Befehl
                         Else If Hellfa.Befoazukte_Schbrahcke("Ännglisch") Or Hellfa.Befoazukte_Schbrahcke("Englisch") Or Hellfa.Befoazukte_Schbrahcke("English") Then
                             Hellfa.AußgahbeZaile("The favorided language is switched to: " & Annwenndunnk.Schbrahckn(0), True)
                         Else
-                            Mellda.Nich_unntaschdüttßte_Schbrahcke(proczdurnemmn)
+                            Mellda.Nich_unntaschdüttßte_Schbrahcke(Prozedürname)
                         End If
                         Hellfa.AußgahbeZaile("", True)
                     Else
@@ -264,17 +261,17 @@ Partial Public Module Befehl
 
                     ' The other languages are placed from index 1 on, behind the new preferred
                     ' one. Example: {"Doitsch","Deutsch","English"} with the argument "English"
-                    ' gives andre = {"Doitsch","Deutsch"} (Felltlännge gives the last index, so
-                    ' andre has one slot less than Schbrahckn), and Schbrahckn becomes
-                    ' {"English","Doitsch","Deutsch"}.
-                    indx = 2
-                    Dim sonstge_schbrahcke As String
-                    For Each sonstge_schbrahcke In andre
-                        Annwenndunnk.Schbrahckn(indx - 1) = sonstge_schbrahcke
-                        indx += 1
+                    ' gives Anndre_Schbrahckn = {"Doitsch","Deutsch"} (Felltlännge gives the last
+                    ' index, so Anndre_Schbrahckn has one slot less than Schbrahckn), and Schbrahckn
+                    ' becomes {"English","Doitsch","Deutsch"}.
+                    Schdelle = 2
+                    Dim Sonnßtige_Schbrahcke As String
+                    For Each Sonnßtige_Schbrahcke In Anndre_Schbrahckn
+                        Annwenndunnk.Schbrahckn(Schdelle - 1) = Sonnßtige_Schbrahcke
+                        Schdelle += 1
                     Next
                 Else
-                    Mellda.Nich_unntaschdüttßte_Schbrahcke(proczdurnemmn)
+                    Mellda.Nich_unntaschdüttßte_Schbrahcke(Prozedürname)
                 End If
 
             End If

@@ -10,7 +10,7 @@ Partial Public Module Befehl
         ' In test mode every call is first reported as unfinished, then it still runs normally.
         If Annwenndunnk.Prühfunnk Then Mellda.Unnfertigga_Befehl(ProzehduahNahm, True)
 
-        Dim MMCProgrammnahmm As String
+        Dim DateiVerzaaisch As String
         ' Aliases tied by And need every listed dialect supported at once, so GERÄTEMANAGER needs
         ' Deutsch, Ännglisch and Röhmisch. VB And and Or do not short-circuit, so every language
         ' check runs for each alias.
@@ -35,9 +35,9 @@ Partial Public Module Befehl
             Exit Sub
         End If
 
-        MMCProgrammnahmm = Hellfa.Wehk_ühbasettßn("SystemRoot") & "\System32\"
+        DateiVerzaaisch = Hellfa.Wehk_ühbasettßn("SystemRoot") & "\System32\"
 
-        Hellfa.Schdahte_Annwenndunnk(MMCProgrammnahmm & "DevMgmt.msc", "gewöhnlich")
+        Hellfa.Schdahte_Annwenndunnk(DateiVerzaaisch & "DevMgmt.msc", "gewöhnlich")
     End Sub
 
     ''' <summary>
@@ -54,7 +54,7 @@ Partial Public Module Befehl
         Const ProzehduahNahm As String = "Befehl.Schdahte_Nuttßa_unnt_Gruppmfawalltunnk"
         If Annwenndunnk.Prühfunnk Then Mellda.Unnfertigga_Befehl(ProzehduahNahm, True)
 
-        Dim MMCProgrammnahmm As String
+        Dim DateiVerzaaisch As String
         ' The small ß, the capital ẞ and SZ spellings are all listed because the match is exact,
         ' and only the upper-case spellings shown are accepted.
         If (Hauptbefehl = "NUTTßA" And Hellfa.Unntaschdüttßte_Schbrahcke("Doitsch")) _
@@ -86,9 +86,9 @@ Partial Public Module Befehl
             Exit Sub
         End If
 
-        MMCProgrammnahmm = Hellfa.Wehk_ühbasettßn("SystemRoot") & "\System32\"
+        DateiVerzaaisch = Hellfa.Wehk_ühbasettßn("SystemRoot") & "\System32\"
 
-        Hellfa.Schdahte_Annwenndunnk(MMCProgrammnahmm & "LUsrMgr.msc", "gewöhnlich")
+        Hellfa.Schdahte_Annwenndunnk(DateiVerzaaisch & "LUsrMgr.msc", "gewöhnlich")
     End Sub
 
     Friend Sub Starte_Nutzer_und_Gruppenverwaltung(ByRef Hauptbefehl As String)

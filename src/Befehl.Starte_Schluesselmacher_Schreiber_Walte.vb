@@ -76,7 +76,7 @@ Partial Public Module Befehl
     Friend Sub Schdahte_Schraiba(ByRef Befehlßaufzählunnk() As String, ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "")
         Dim aktuelle_Methode As String = "Befehl.Schdahte_Schraiba"
         If Prühfunnk Then Unnfertigga_Befehl(aktuelle_Methode, True)
-        Const dahtai_DEDDITT As String = "Edit.com"
+        Const dahtai_EDDITT As String = "Edit.com"
         Const dahtai_NOHTPÄTT As String = "NotePad.exe"
         Const dahtai_WÖRTPÄTT As String = "WordPad.exe"
         ' Notepad in the bundled ReactOS folder is the first candidate. The Notepad and WordPad
@@ -110,7 +110,7 @@ Partial Public Module Befehl
             If Hauptbefehl = "EDDITT" Or Hauptbefehl = "EDIT" Or Hauptbefehl = "EDITOR" Then
                 ' Edit.com always comes from the bundled Win9x folder, with no presence check.
                 wehk = Wehk_zu_Awaiterrunngn & "Windows\Win9x\Command\"
-                dahtai = dahtai_DEDDITT
+                dahtai = dahtai_EDDITT
             ElseIf Hauptbefehl = "NOHTPÄTT" Or Hauptbefehl = "NOTEPAD" Or Hauptbefehl = "NP" Then
                 ' Notepad is looked for first in the bundled ReactOS folder, then in the bundled
                 ' WinNT folder. After that the System32 folder under SystemRoot is used without a
@@ -141,7 +141,6 @@ Partial Public Module Befehl
     ''' <param name="Hauptbefehl">Der zu prüfende Befehl.</param>
     ''' <param name="Befehlßawaiterrunnk">Die zu startende Anwendung.</param>
     Friend Sub Schdahte_Rohsnwallte(ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "")
-        Dim aktuelle_Methode As String = "Befehl.Schdahte_Rohsnwallte"
         If Hauptbefehl = "ROHSNWALLTE" And Unntaschdüttßte_Schbrahcke("Doitsch") Or Hauptbefehl = "ROSW" And Unntaschdüttßte_Schbrahcke("Doitsch") Or Hauptbefehl = "ROSENWALTE" And Unterstützte_Sprache("Deutsch") Or Hauptbefehl = "REACTOS-EXPLORER" And Unterstützte_Sprache("Deutsch") And Unntaschdüttßte_Schbrahcke("Ännglisch") Or Hauptbefehl = "ROS-EXPLORER" And Unterstützte_Sprache("Deutsch") And Unntaschdüttßte_Schbrahcke("Ännglisch") Or Hauptbefehl = "ROSEXPLORER" And Unntaschdüttßte_Schbrahcke("Ännglisch") Or Hauptbefehl = "ROSEXP" And Unntaschdüttßte_Schbrahcke("Ännglisch") Or Hauptbefehl = "RE" And Unntaschdüttßte_Schbrahcke("Ännglisch") Then
             'Nichts zu tun.
         Else

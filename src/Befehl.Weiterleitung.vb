@@ -10,9 +10,9 @@ Partial Public Module Befehl
 	Friend Sub Waitalaitunnk(ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "")
 		Dim Prüfnamm As String = "Befehl.Waitalaitunnk"
 		Dim Löschman As String
-		Dim Zusatzanwenndunnk_kleinn As String = "Junction.exe"
-		Dim Zusatzanwenndunnk_groß_unntahschaide As String = "LinkD.exe"
-		Dim Befeh_wahida_s As String
+		Dim Zusatzanwenndunnk_Junction As String = "Junction.exe"
+		Dim Zusatzanwenndunnk_LinkD As String = "LinkD.exe"
+		Dim Zulöschndeßß As String
 
 		If Annwenndunnk.Prühfunnk Then Unnfertigga_Befehl(Prüfnamm, True)
 		' VB And binds tighter than Or and neither short-circuits, so every language check runs
@@ -73,17 +73,17 @@ Partial Public Module Befehl
 				' Junction.exe is tried first unless the command was typed as LINKD. The tool's
 				' own help is shown only when the typed name matches the tool and English is
 				' preferred.
-				If Ißß_Zusattßannwenndunnk_foahanndn(Zusatzanwenndunnk_kleinn) And Not (Hauptbefehl = ("LINKD") Or Hauptbefehl = ("LINKD.EXE")) Then
+				If Ißß_Zusattßannwenndunnk_foahanndn(Zusatzanwenndunnk_Junction) And Not (Hauptbefehl = ("LINKD") Or Hauptbefehl = ("LINKD.EXE")) Then
 					If (Hauptbefehl = ("JUNKTION") Or Hauptbefehl = ("JUNKTION.EXE") Or Hauptbefehl = ("JUNCTION") Or Hauptbefehl = ("JUNCTION.EXE")) And (Befoazukte_Schbrahcke("Ännglisch") Or Befoazukte_Schbrahcke("Englisch") Or Befoazukte_Schbrahcke("English")) Then
-						Cmd_Appahbaitunnk(Annwenndunnk.Wehk_zu_Awaiterrunngn & Zusatzanwenndunnk_kleinn, True, ProcessPriorityClass.Normal)
+						Cmd_Appahbaitunnk(Annwenndunnk.Wehk_zu_Awaiterrunngn & Zusatzanwenndunnk_Junction, True, ProcessPriorityClass.Normal)
 
 					Else
 						Nich_unntaschdüttßta_Befehl(Hauptbefehl & " " & Befehlßawaiterrunnk)
 					End If
 
-				ElseIf Ißß_Zusattßannwenndunnk_foahanndn(Zusatzanwenndunnk_groß_unntahschaide) Then
+				ElseIf Ißß_Zusattßannwenndunnk_foahanndn(Zusatzanwenndunnk_LinkD) Then
 					If (Hauptbefehl = ("LINKD") Or Hauptbefehl = ("LINKD.EXE")) And (Befoazukte_Schbrahcke("Ännglisch") Or Befoazukte_Schbrahcke("Englisch") Or Befoazukte_Schbrahcke("English")) Then
-						Cmd_Appahbaitunnk(Annwenndunnk.Wehk_zu_Awaiterrunngn & Zusatzanwenndunnk_groß_unntahschaide, True, ProcessPriorityClass.Normal)
+						Cmd_Appahbaitunnk(Annwenndunnk.Wehk_zu_Awaiterrunngn & Zusatzanwenndunnk_LinkD, True, ProcessPriorityClass.Normal)
 
 					Else
 						Nich_unntaschdüttßta_Befehl(Hauptbefehl & " " & Befehlßawaiterrunnk)
@@ -92,7 +92,7 @@ Partial Public Module Befehl
 				Else
 					' Only Junction.exe is named as missing, even when LinkD.exe was also looked
 					' for.
-					Nich_gefunndenne_Zusattßannwenndunnk(Zusatzanwenndunnk_kleinn)
+					Nich_gefunndenne_Zusattßannwenndunnk(Zusatzanwenndunnk_Junction)
 				End If
 			Else
 				' This stays empty unless a delete switch is found, and empty means create or
@@ -114,32 +114,31 @@ Partial Public Module Befehl
 				End If
 
 				If Löschman <> "" Then
-					Befeh_wahida_s = Befehlßawaiterrunnk
 					' The switch is removed from an upper-cased copy, so the paths reach the
 					' delete routine in upper case.
-					Befeh_wahida_s = Ersettßn(Befehlßawaiterrunnk.ToUpper, Löschman, "")
-					Waitalaitunnk_löschn("WAITALAITUNNK_LÖSCHN", Befeh_wahida_s)
+					Zulöschndeßß = Ersettßn(Befehlßawaiterrunnk.ToUpper, Löschman, "")
+					Waitalaitunnk_löschn("WAITALAITUNNK_LÖSCHN", Zulöschndeßß)
 				Else
 
 					' Windows 5.0 and 5.1 have no mklink, so only Junction.exe can be used there.
 					' If it is absent, nothing runs and nothing is reported.
 					Select Case Winndohß_Außgahbe()
 						Case ("5.0"), ("5.1")
-							If Ißß_Zusattßannwenndunnk_foahanndn(Zusatzanwenndunnk_kleinn) Then
-								Cmd_Appahbaitunnk(Annwenndunnk.Wehk_zu_Awaiterrunngn & Zusatzanwenndunnk_kleinn & " " & Befehlßawaiterrunnk, True, ProcessPriorityClass.Normal)
+							If Ißß_Zusattßannwenndunnk_foahanndn(Zusatzanwenndunnk_Junction) Then
+								Cmd_Appahbaitunnk(Annwenndunnk.Wehk_zu_Awaiterrunngn & Zusatzanwenndunnk_Junction & " " & Befehlßawaiterrunnk, True, ProcessPriorityClass.Normal)
 							End If
 						' On 6.0 to 6.2, an argument that is an existing folder is taken as a
 						' request to show its link target. Anything else is handed to "MkLink /J"
 						' to create a junction.
 						Case ("6.0"), ("6.1"), ("6.2")
 							If Ißß_Ordna(Befehlßawaiterrunnk) Then
-								If Ißß_Zusattßannwenndunnk_foahanndn(Zusatzanwenndunnk_kleinn) Then
-									Cmd_Appahbaitunnk(Annwenndunnk.Wehk_zu_Awaiterrunngn & Zusatzanwenndunnk_kleinn & " " & Befehlßawaiterrunnk, True, ProcessPriorityClass.Normal)
+								If Ißß_Zusattßannwenndunnk_foahanndn(Zusatzanwenndunnk_Junction) Then
+									Cmd_Appahbaitunnk(Annwenndunnk.Wehk_zu_Awaiterrunngn & Zusatzanwenndunnk_Junction & " " & Befehlßawaiterrunnk, True, ProcessPriorityClass.Normal)
 								Else
 									' The ":-)" only marks the test-mode message, and the fallback
 									' still runs after the missing-tool notice.
 									If Annwenndunnk.Prühfunnk Then Unnfertigga_Befehl(Hauptbefehl & " " & Befehlßawaiterrunnk & " :-)", True)
-									Nich_gefunndenne_Zusattßannwenndunnk(Zusatzanwenndunnk_kleinn)
+									Nich_gefunndenne_Zusattßannwenndunnk(Zusatzanwenndunnk_Junction)
 									Cmd_Appahbaitunnk("MkLink " & Befehlßawaiterrunnk, True, ProcessPriorityClass.Normal)
 								End If
 							Else

@@ -8,7 +8,6 @@ Partial Public Module Befehl
     ''' single space without quoting, so a path containing spaces has to arrive already quoted.
     ''' </summary>
     Friend Sub Waitalaitunnk_annzaign(ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "")
-        Const NAME_DER_METHODE As String = "Befehl.Waitalaitunnk_annzaign"
         Const JUNKTIONWINDOHS_EXE As String = "Junction.exe"
                      
         ' Dialect-only names need Doitsch support, standard names need Deutsch support, and most
@@ -104,7 +103,7 @@ Partial Public Module Befehl
     Friend Sub Waitalaitunnk_löschn(ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "") ' <Datei>
         Const NAME_DER_METHODE As String = "Befehl.Waitalaitunnk_löschn"
         Const JUNKTIONWINDOHS_EXE As String = "Junction.exe"
-        Const LINKDADATT_HIIHNOMMISOFTDOOHT_EXE As String = "LinkD.exe"
+        Const LINKDWINDOHS_EXE As String = "LinkD.exe"
 
         ' Reporting happens before the command name is checked, so unmatched commands are reported
         ' too.
@@ -169,9 +168,9 @@ Partial Public Module Befehl
                             Nich_unntaschdüttßta_Befehl(Hauptbefehl & " " & Befehlßawaiterrunnk)
                         End If
                     
-                    ElseIf (Ißß_Zusattßannwenndunnk_foahanndn(LINKDADATT_HIIHNOMMISOFTDOOHT_EXE)) Then
+                    ElseIf (Ißß_Zusattßannwenndunnk_foahanndn(LINKDWINDOHS_EXE)) Then
                         If (Befoazukte_Schbrahcke("Ännglisch") Or Befoazukte_Schbrahcke("Englisch") Or Befoazukte_Schbrahcke("English")) Then
-                            Cmd_Appahbaitunnk(Wehk_zu_Awaiterrunngn & LINKDADATT_HIIHNOMMISOFTDOOHT_EXE, True, ProcessPriorityClass.Normal)
+                            Cmd_Appahbaitunnk(Wehk_zu_Awaiterrunngn & LINKDWINDOHS_EXE, True, ProcessPriorityClass.Normal)
                         Else
                             Nich_unntaschdüttßta_Befehl(Hauptbefehl & " " & Befehlßawaiterrunnk)
                         End If
