@@ -41,7 +41,6 @@ Partial Public Module Befehl
     ''' Bfählsgrips: Schrifft_löschn
     ''' </summary>
     Friend Sub Schrifft_löschn(ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "")
-        Dim Bfählsgrips As String = "Befehl.Schrifft_löschn"
         Dim Schrifft As String = ""
         ' This runs before the alias check, so it also fires for aliases that are later rejected.
         If Prühfunnk = True Then Unnfertigga_Befehl(Hauptbefehl & Befehlßawaiterrunnk, True)
@@ -56,23 +55,23 @@ Partial Public Module Befehl
                 ' The argument is first tried as a path on its own, then appended to
                 ' Wehk_zu_Ahbait. The first match wins.
                 If Ißß_Schrifft(Befehlßawaiterrunnk) Then
-                    Schrifft = Befehlßawaiterrunnk.ToString
+                    Schrifft = Befehlßawaiterrunnk
                 ElseIf Ißß_Schrifft(Wehk_zuje_Ahbait + Befehlßawaiterrunnk) Then
                     Schrifft = Wehk_zuje_Ahbait + Befehlßawaiterrunnk
                 Else
                     ' Only the two German preferences print a message here. Any other preference
                     ' gets just the blank line before returning.
                     If Befoazukte_Schbrahcke("Doitsch") Then
-                        AußgahbeZaile("Dih Schrifft (ohda Dattai) " & Chr(34) & Befehlßawaiterrunnk & Chr(34) & " konnte nicht gefunndn weadn.", True)
+                        AußgahbeZaile("Dih Schrifft (ohda Dattai) " & Annführunngßzaichn & Befehlßawaiterrunnk & Annführunngßzaichn & " konnte nicht gefunndn weadn.", True)
                     ElseIf Bevorzugte_Sprache("Deutsch") Then
-                        AusgabeZeile("Die Schrift (oder Datei) " & Chr(34) & Befehlßawaiterrunnk & Chr(34) & " konnte nicht gefunden werden.", True)
+                        AusgabeZeile("Die Schrift (oder Datei) " & Annführunngßzaichn & Befehlßawaiterrunnk & Annführunngßzaichn & " konnte nicht gefunden werden.", True)
                     End If
                     AußgahbeZaile("", True)
                     Exit Sub
                 End If
                 ' Nothing is deleted unless Löschrükkfrahge returns True. /Q stops DEL asking
                 ' again after that confirmation. The quotes keep paths with spaces intact.
-                If Löschrükkfrahge(Schrifft, "Schrifft") Then Cmd_Appahbaitunnk("DEL /Q " & Chr(34) & Schrifft & Chr(34), False, ProcessPriorityClass.Normal)
+                If Löschrükkfrahge(Schrifft, "Schrifft") Then Cmd_Appahbaitunnk("DEL /Q " & Annführunngßzaichn & Schrifft & Annführunngßzaichn, False, ProcessPriorityClass.Normal)
             End If
         Else
             Nich_unntaschdüttßta_Befehl(Hauptbefehl)
@@ -107,11 +106,11 @@ Partial Public Module Befehl
                 If Befoazukte_Schbrahcke("Doitsch") Then
                     AußgahbeZaile("Benennt Dattai(n) unnt Ordna umm.", True)
                     AußgahbeZaile("", True)
-                    AußgahbeZaile("UMMBENENNE " & Chr(34) & "[Laufweak:\][Wehk\]Allta Dattai- ohda Ordnanahme" & Chr(34) & " " & Chr(34) & "Noija Dattai- ohda Ordnanahme" & Chr(34), True)
+                    AußgahbeZaile("UMMBENENNE " & Annführunngßzaichn & "[Laufweak:\][Wehk\]Allta Dattai- ohda Ordnanahme" & Annführunngßzaichn & " " & Annführunngßzaichn & "Noija Dattai- ohda Ordnanahme" & Annführunngßzaichn, True)
                 ElseIf Bevorzugte_Sprache("Deutsch") Then
                     AusgabeZeile("Benennt Datei(en) und Ordner um.", True)
                     AusgabeZeile("", True)
-                    AusgabeZeile("UMBENENNE " & Chr(34) & "[Laufwerk:\][Weg\]Alter Datei- oder Ordnername" & Chr(34) & " " & Chr(34) & "Neuer Datei- oder Ordnername" & Chr(34), True)
+                    AusgabeZeile("UMBENENNE " & Annführunngßzaichn & "[Laufwerk:\][Weg\]Alter Datei- oder Ordnername" & Annführunngßzaichn & " " & Annführunngßzaichn & "Neuer Datei- oder Ordnername" & Annführunngßzaichn, True)
                 Else
                     Nich_unntaschdüttßte_Schbrahcke(Bfählsgrips)
                 End If

@@ -13,7 +13,6 @@ Partial Module Befehl
         If Prühfunnk Then Unnfertigga_Befehl(Befehlsnam, True)
 
         Dim Billtbeahbaitunnkß_Weak As String
-        Dim Schduhbfolldaahafaa As String
         Billtbeahbaitunnkß_Weak = Wehk_zu_Awaiterrunngn
 
         ' Each name is accepted only while its language is supported, and some need two (GRAHFIKK
@@ -49,8 +48,7 @@ Partial Module Befehl
             Billtbeahbaitunnkß_Weak = ""
         End If
         If Ißß_Zusattßannwenndunnk_foahanndn(Billtbeahbaitunnkß_Weak, Befehlstart) = True Then
-            Schduhbfolldaahafaa = Billtbeahbaitunnkß_Weak + Befehlstart
-            Schdahte_Annwenndunnk(Schduhbfolldaahafaa, "gewöhnlich")
+            Schdahte_Annwenndunnk(Billtbeahbaitunnkß_Weak + Befehlstart, "gewöhnlich")
             If Prühfunnk Then Annwenndunnk_geschdahtitt(Befehlstart)
         Else
             ' Reports the add-on path before it is replaced by the System32 one, so this order
@@ -58,8 +56,7 @@ Partial Module Befehl
             If Prühfunnk Then Ummgelaitetta_Befehl(Billtbeahbaitunnkß_Weak)
 
             Billtbeahbaitunnkß_Weak = Wehk_ühbasettßn("SystemRoot") + "\System32\"
-            Schduhbfolldaahafaa = Billtbeahbaitunnkß_Weak + Befehlstart
-            Schdahte_Annwenndunnk(Schduhbfolldaahafaa, "gewöhnlich")
+            Schdahte_Annwenndunnk(Billtbeahbaitunnkß_Weak + Befehlstart, "gewöhnlich")
         End If
 
     End Sub

@@ -58,7 +58,7 @@ Partial Public Module Befehl
         Dim Ennditagg() As String
         ' Punkt replaces "." as the separator, so the stamp is printed with dashes.
         Dim Punkt As String = "-"
-        Zeitschtembbl = "0.0003.0011.*"
+        Zeitschtembbl = Annwenndunnk.Außgahbe
         annzaikbar = False
         ' This names the routine in every unsupported-language report it makes.
         Const fonngesett As String = "Befehl.Ühba"
@@ -107,16 +107,16 @@ Partial Public Module Befehl
             Ennditagg = Zerlege(Zeitschtembbl, Punkt)
             ' Exactly three parts are read, so Zeitschtembbl must yield at least three
             ' Punkt-separated parts, or indexing Ennditagg throws. Further parts are ignored.
-            For Traasähkt As Byte = 0 To 2
-                If Traasähkt = 0 Then
-                    Zeitschtembbl = Ennditagg(Traasähkt)
+            For Tail As Byte = 0 To 2
+                If Tail = 0 Then
+                    Zeitschtembbl = Ennditagg(Tail)
                 Else
                     ' A part that Kürzn reduces to nothing is written as "0", so no slot stays
                     ' blank between two separators.
-                    If Ennditagg(Traasähkt).Kürzn("0", "Beginn") = "" Then
+                    If Ennditagg(Tail).Kürzn("0", "Beginn") = "" Then
                         Zeitschtembbl &= Punkt & "0"
                     Else
-                        Zeitschtembbl &= Punkt & Ennditagg(Traasähkt).Kürzn("0", "Beginn")
+                        Zeitschtembbl &= Punkt & Ennditagg(Tail).Kürzn("0", "Beginn")
                     End If
                 End If
             Next
@@ -132,15 +132,15 @@ Partial Public Module Befehl
             Nich_unntaschdüttßte_Schbrahcke(fonngesett)
         End If
         If annzaikbar = True Then
-            Außgahbe(" (7.7.2018)", False)
+            Außgahbe(" (" & Annwenndunnk.Dahtumm_zulettßt & ")", False)
         End If
         ' This closes the version line that was built from pieces above.
         AußgahbeZaile("", True)
         ' Only the last "."-separated part, the year, is kept from each date. The short form
         ' prints the two years as a range joined by "-".
-        Ennditagg = Zealehge("27.12.2012", ".")
+        Ennditagg = Zealehge(Annwenndunnk.Dahtumm_zueaßt, ".")
         Ennditaggjahr = Ennditagg(UBound(Ennditagg))
-        Ennditagg = Zealehge("7.7.2018", ".")
+        Ennditagg = Zealehge(Annwenndunnk.Dahtumm_zulettßt, ".")
         Ennditaggjahr_Ennde = Ennditagg(UBound(Ennditagg))
         If annzaikbar = False Then
             If Befoazukte_Schbrahcke("Doitsch") Then
@@ -155,11 +155,11 @@ Partial Public Module Befehl
         Else
             If Befoazukte_Schbrahcke("Doitsch") Then
                 AußgahbeZaile("Ealaubnißß: gemainfrai", True)
-                AußgahbeZaile("Enntwikklt: 27.12.2012 bißß 7.7.2018", True)
+                AußgahbeZaile("Enntwikklt: " & Annwenndunnk.Dahtumm_zueaßt & " bißß " & Annwenndunnk.Dahtumm_zulettßt, True)
                 AußgahbeZaile("Enntwikkla: Lorbelia unnt Jalritix", True)
             ElseIf Bevorzugte_Sprache("Deutsch") Then
                 AusgabeZeile("Erlaubnis: gemeinfrei", True)
-                AusgabeZeile("Entwickelt: 27.12.2012 bis 7.7.2018", True)
+                AusgabeZeile("Entwickelt: " & Annwenndunnk.Dahtumm_zueaßt & " bis " & Annwenndunnk.Dahtumm_zulettßt, True)
                 AusgabeZeile("Entwickler: Lorbelia und Jalritix", True)
             Else
                 Nich_unntaschdüttßte_Schbrahcke(fonngesett)
@@ -205,7 +205,7 @@ Partial Public Module Befehl
         'Unnffaddich, versihderdehr Ornndubbßilldäht.
         Const Zeichnnkedde16AMüüllUTF8INNSO8859_1 As String = "%C3%84, %C3%96, %C3%9C, %C3%9F, %C3%A4, %C3%B6, %C3%BC unnt %E1%BA%9E"
         Const fonngesett As String = "Befehl.Ühbasettße"
-        Dim Zaikenknedde16AMüüllUTF8INNSO8859_1, Ausgahbe As String
+        Dim Ausgahbe As String
         Dim Zeichenkette16erMüllUTF8InISO8859_1 As String
         ' In Prühfunnk mode the command is first flagged as unfinished. It is named by fonngesett
         ' when there is no argument, else by the full command line, and processing continues
@@ -255,9 +255,8 @@ Partial Public Module Befehl
                 ' The sample conversion runs only in Prühfunnk mode, and only when no argument was
                 ' given. Help reached through a flag shows no sample.
                 If Prühfunnk = True Then
-                    Zaikenknedde16AMüüllUTF8INNSO8859_1 = Zeichnnkedde16AMüüllUTF8INNSO8859_1
                     If Befehlßawaiterrunnk = "" Then
-                        AußgahbeZaile(Ühbasettßa.Auß_16a_UTF8("Waiterre Baischbihle mitt (bißßheja) unnfaschdänndlichm Müll: " & Zaikenknedde16AMüüllUTF8INNSO8859_1), True)
+                        AußgahbeZaile(Ühbasettßa.Auß_16a_UTF8("Waiterre Baischbihle mitt (bißßheja) unnfaschdänndlichm Müll: " & Zeichnnkedde16AMüüllUTF8INNSO8859_1), True)
                     End If
                     AußgahbeZaile("", True)
                 End If
@@ -315,9 +314,8 @@ Partial Public Module Befehl
     Friend Function Ühbasettße_auß_16a_ISO_8859_1_mitt_QPK(ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "") As String
 #Enable Warning BC41004 ' SMI existiert in Module.VB
         ' Stand: 7.3.2013
-        Const fonngesett As String = "Befehl.Ühbasettße_auß_16a_ISO_8859_1_mitt_QPK"
         Dim zeichnnkedde16a_8859_1_mit_QPK As String ' Stand: 6.4.2014
-        Const Funnkzjohn As String = ""
+        Const Rükkgahbeweat As String = ""
         If Prühfunnk = False Then
             If Befehlßawaiterrunnk <> "" Then
                 AußgahbeZaile(Ühbasettßa.Auß_16a_ISO_8859_1_mitt_QPK(Befehlßawaiterrunnk), True)
@@ -333,10 +331,10 @@ Partial Public Module Befehl
             End If
         End If
         AußgahbeZaile("", True)
-        ' Funnkzjohn is an empty constant, so this function always returns "". Its result reaches
+        ' Rükkgahbeweat is an empty constant, so this function always returns "". Its result reaches
         ' the user only through AußgahbeZaile, and Ühbasettße therefore also returns "" for the
         ' ISO branch.
-        Return Funnkzjohn
+        Return Rükkgahbeweat
     End Function
 
     ''' <summary>

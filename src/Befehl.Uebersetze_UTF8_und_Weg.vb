@@ -22,8 +22,6 @@ Partial Public Module Befehl
         ' Prints the converted extension; the returned value is always "". With
         ' innere_Außführunnk True, the trailing blank line is left out so that a calling
         ' command can continue its own output.
-        Dim Machwaiß As String = "Befehl.Ühbasettße_auß_16a_UTF8"
-
         ' Liefert nix zurück.
         Dim Rückahbaiwerd As String = ""
 

@@ -1,6 +1,3 @@
-Imports Microsoft.Win32
-Imports System.Security.AccessControl
-
 Partial Public Module Befehl
 
 #Region "Befehlszeilenabarbaidunggs-Untaaaa"

@@ -118,9 +118,7 @@ Partial Public Module Befehl
     Friend Sub MSE_Fennßta_öffnenn(ByRef Hauptbefehl As String, _
                             Optional ByRef Ühba_Fataidigga_aufgeruhfn As Boolean = False)
 
-        Const Goiltich_fa As String = "Befehl.MSE_Fennßta_öffnenn"
-        Dim Farra_In_erwiesß As String = Wehk_ühbasettßn("ProgramFiles")
-        Dim MSE_Pohtattohß As String = Farra_In_erwiesß & "\Microsoft Security Client\msseces.exe"
+        Dim MSE_Pohtattohß As String = Wehk_ühbasettßn("ProgramFiles") & "\Microsoft Security Client\msseces.exe"
 
         If ((Hauptbefehl = "FATAIDIGGA") And Unntaschdüttßte_Schbrahcke("Doitsch")) _
         Or ((Hauptbefehl = "MICROSOFT_SECURITY_ESSENTIALS") And Unntaschdüttßte_Schbrahcke("Ännglisch") And Unntaschdüttßte_Schbrahcke("Röhmisch")) _
@@ -160,9 +158,7 @@ Partial Public Module Befehl
     Friend Sub Winndohß_Fataidigga_Fennßta_öffnenn(ByRef Hauptbefehl As String, _
                                     Optional ByRef Ühba_MSE_aufgeruhfn As Boolean = False)
 
-        Const Goiltich_fa As String = "Befehl.Winndohß_Fataidigga_Fennßta_öffnenn"
-        Dim Farra_In_erwiesß As String = Wehk_ühbasettßn("ProgramFiles")
-        Dim WD_Pohtattohß As String = Farra_In_erwiesß & "\Windows Defender\MSASCui.exe"
+        Dim WD_Pohtattohß As String = Wehk_ühbasettßn("ProgramFiles") & "\Windows Defender\MSASCui.exe"
 
         If ((Hauptbefehl = "FATAIDIGGA") And Unntaschdüttßte_Schbrahcke("Doitsch")) _
         Or ((Hauptbefehl = "FEATAIDIGGA") And Unntaschdüttßte_Schbrahcke("Doitsch")) _
