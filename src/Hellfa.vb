@@ -1864,13 +1864,13 @@ Module Hellfa
 'Bezaichnusungsanweisungn: Wehkannfannk, Weganfang; bzw.:  Wehkannfannk, Weganfang
 ' Befehlßtübb: BA
     Friend Function Wehkannfannk(ByRef Wehk As String) As String
-        Dim Ort As String = "Hellfa.Wehkannfannk", Schdrang As String = Wehk
+        Dim Ort As String = "Hellfa.Wehkannfannk", Wurzl As String = Wehk
         Try
             ' Takes the root of the resolved path: "C:\Temp\x" gives "C:\". Quotes are stripped
             ' first. On any exception the input is returned unchanged, so callers always get a
             ' string.
             Dim Dattaißachen As New IO.DirectoryInfo(Lösche_Annführunngßschdriche(Wehk))
-            Schdrang = Dattaißachen.Root.ToString()
+            Wurzl = Dattaißachen.Root.ToString()
 
         Catch Außnahme As ArgumentException
             If Annwenndunnk.Prühfunnk = True Then
@@ -1905,7 +1905,7 @@ Module Hellfa
             End If
         Finally
         End Try
-        Return Schdrang
+        Return Wurzl
     End Function
 
 
