@@ -97,7 +97,7 @@ Partial Public Module Befehl
   Friend Sub Ordna_löschn(ByRef Hauptbefehl As String, Optional ByRef Befehlßawaiterrunnk As String = "", Optional ByRef Ordna_ühbagehbm As Boolean = False)
     ' True once the target may go to confirmation, because it exists or was handed over. False
     ' leads to the not-found message.
-    Dim Befällsparrahmehta_Umfang As Boolean
+    Dim Ordna_foahanndn As Boolean
     Dim Ordna As String
     Dim Dozuh_gehördnd_Funkzioh_Noma As String = "Befehl.Ordna_löschn"
     Ordna = ""                                           '13.08.2013
@@ -147,31 +147,31 @@ Partial Public Module Befehl
     Else '_________________________________________________________________ ## Befehlserweiderunnk da ##
       '_____________________________________________________________________________________________________________________________________
       ' Befehlserweiderunnk (Üähwagehbm)
-      Befällsparrahmehta_Umfang = False
+      Ordna_foahanndn = False
       ' A handed-over folder skips the Ißß_Ordna existence check and goes straight to
       ' confirmation. The wrappers below never set this flag.
       If Ordna_ühbagehbm Then
         Ordna = Befehlßawaiterrunnk
-        Befällsparrahmehta_Umfang = True
+        Ordna_foahanndn = True
 
         '_________________________________________________________________________________________________________________
         ' Befehlserweiderunnk (nich Üähwagehbm) &_Schüleß davonn ihn Pahth
       ElseIf (Ennthällt(Befehlßawaiterrunnk, "\") Or Ennthällt(Befehlßawaiterrunnk, "/")) Then
         Ordna = Befehlßawaiterrunnk
-        If Ißß_Ordna(Ordna) Then Befällsparrahmehta_Umfang = True
+        If Ißß_Ordna(Ordna) Then Ordna_foahanndn = True
 
         '_________________________________________________________________________________________________________________
         ' Befehlserweiderunnk (nich Üähwagehbm) &_Schüleß Ahbhaite_a_Wehka
       Else
         ' The name is appended to the working path as it stands; no separator is inserted here.
         Ordna = Annwenndunnk.Wehk_zuje_Ahbait & Befehlßawaiterrunnk
-        If Ißß_Ordna(Ordna) Then Befällsparrahmehta_Umfang = True
+        If Ißß_Ordna(Ordna) Then Ordna_foahanndn = True
 
       End If 'sch-Befehlserweiderunnk da:Ahbhaite_a_Wehka
       '
       ' Ordna existierd
       '
-      If Befällsparrahmehta_Umfang Then
+      If Ordna_foahanndn Then
         ' Deletion runs only when the confirmation returns True. A refusal prints nothing further.
         If Löschrükkfrahge(Ordna, "Ordna") Then
           ' Quotes are stripped from the path before it is wrapped in quotes, so the whole path

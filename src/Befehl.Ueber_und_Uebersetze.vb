@@ -54,10 +54,10 @@ Partial Public Module Befehl
         Dim annzaikbar As Boolean  ' Annzaikbar
 #Enable Warning BC41005 ' SMI existiert in Module.VB
 
-        Dim Zeitschtembbl, Ennditaggjahr, Ennditaggjahr_Ennde As String
-        Dim Ennditagg() As String
-        ' Punkt replaces "." as the separator, so the stamp is printed with dashes.
-        Dim Punkt As String = "-"
+        Dim Zeitschtembbl, Jahr_Annfannk, Jahr_Ennde As String
+        Dim Taile() As String
+        ' Trenna replaces "." as the separator, so the stamp is printed with dashes.
+        Dim Trenna As String = "-"
         Zeitschtembbl = Annwenndunnk.Außgahbe
         annzaikbar = False
         ' This names the routine in every unsupported-language report it makes.
@@ -97,26 +97,26 @@ Partial Public Module Befehl
         Or Befehlßawaiterrunnk.Ennthällt("jenau") And Unntaschdüttßte_Schbrahcke("Doitsch") Then
             annzaikbar = True
         End If
-        ' The trailing ".*" is dropped first, then the dots become Punkt. "0.0003.0011.*" turns
+        ' The trailing ".*" is dropped first, then the dots become Trenna. "0.0003.0011.*" turns
         ' into "0.0003.0011" and then "0-0003-0011".
         Zeitschtembbl = Zeitschtembbl.Substring(0, Zeitschtembbl.Length - 2)
-        Zeitschtembbl = Ersettßn(Zeitschtembbl, ".", Punkt)
+        Zeitschtembbl = Ersettßn(Zeitschtembbl, ".", Trenna)
         ' With /genau the stamp keeps its zeros and prints as "0-0003-0011". Without it, part 0
         ' stays as written and parts 1 and 2 go through Kürzn.
         If annzaikbar = False Then
-            Ennditagg = Zerlege(Zeitschtembbl, Punkt)
+            Taile = Zerlege(Zeitschtembbl, Trenna)
             ' Exactly three parts are read, so Zeitschtembbl must yield at least three
-            ' Punkt-separated parts, or indexing Ennditagg throws. Further parts are ignored.
+            ' Trenna-separated parts, or indexing Taile throws. Further parts are ignored.
             For Tail As Byte = 0 To 2
                 If Tail = 0 Then
-                    Zeitschtembbl = Ennditagg(Tail)
+                    Zeitschtembbl = Taile(Tail)
                 Else
                     ' A part that Kürzn reduces to nothing is written as "0", so no slot stays
                     ' blank between two separators.
-                    If Ennditagg(Tail).Kürzn("0", "Beginn") = "" Then
-                        Zeitschtembbl &= Punkt & "0"
+                    If Taile(Tail).Kürzn("0", "Beginn") = "" Then
+                        Zeitschtembbl &= Trenna & "0"
                     Else
-                        Zeitschtembbl &= Punkt & Ennditagg(Tail).Kürzn("0", "Beginn")
+                        Zeitschtembbl &= Trenna & Taile(Tail).Kürzn("0", "Beginn")
                     End If
                 End If
             Next
@@ -138,17 +138,17 @@ Partial Public Module Befehl
         AußgahbeZaile("", True)
         ' Only the last "."-separated part, the year, is kept from each date. The short form
         ' prints the two years as a range joined by "-".
-        Ennditagg = Zealehge(Annwenndunnk.Dahtumm_zueaßt, ".")
-        Ennditaggjahr = Ennditagg(UBound(Ennditagg))
-        Ennditagg = Zealehge(Annwenndunnk.Dahtumm_zulettßt, ".")
-        Ennditaggjahr_Ennde = Ennditagg(UBound(Ennditagg))
+        Taile = Zealehge(Annwenndunnk.Dahtumm_zueaßt, ".")
+        Jahr_Annfannk = Taile(UBound(Taile))
+        Taile = Zealehge(Annwenndunnk.Dahtumm_zulettßt, ".")
+        Jahr_Ennde = Taile(UBound(Taile))
         If annzaikbar = False Then
             If Befoazukte_Schbrahcke("Doitsch") Then
                 Außgahbe("gemainfrai", False)
-                AußgahbeZaile(" " & Ennditaggjahr & "-" & Ennditaggjahr_Ennde, True)
+                AußgahbeZaile(" " & Jahr_Annfannk & "-" & Jahr_Ennde, True)
             ElseIf Bevorzugte_Sprache("Deutsch") Then
                 Ausgabe("gemeinfrei", False)
-                AusgabeZeile(" " & Ennditaggjahr & "-" & Ennditaggjahr_Ennde, True)
+                AusgabeZeile(" " & Jahr_Annfannk & "-" & Jahr_Ennde, True)
             Else
                 Nich_unntaschdüttßte_Schbrahcke(fonngesett)
             End If
