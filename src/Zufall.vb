@@ -102,12 +102,12 @@ Public Module Zufall
     Public Sub Aschaffe_Baitzahl()
         ' The array bound is 0, so b holds one element and NextBytes yields a single value from 0
         ' to 255.
-        Const z As Integer = 0 : Dim b(0) As Byte
+        Dim b(0) As Byte
 
         With New Random
             .NextBytes(b)
 
-            AußgahbeZaile(CStr(b(z)), ja)
+            AußgahbeZaile(CStr(b(0)), ja)
 
         End With
 
